@@ -1,0 +1,190 @@
+Option Strict Off
+Option Explicit On
+Imports VB = Microsoft.VisualBasic
+Imports Microsoft.Office.Interop.Excel
+Partial Friend Class frmBracing
+	Inherits System.Windows.Forms.Form
+	
+	Private Sub cmdMatchIntBrc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMatchIntBrc.Click
+		'This call back assigns the internal braces positions to the web
+		'stiffeners positions and plugs them into the web stiffener grid.
+
+		Dim intJjf As Short
+
+		' With no internal braces, the stiffener list is left unchanged rather than cleared.
+		If intIbrcFrm = 0 Then Exit Sub
+		intWbstFrm = intIbrcFrm
+		' The extra row is header row 0. Stiffener i takes row i: its number goes in column 0 and
+		' the brace position in column 1.
+		WebStfGrid.Rows = intWbstFrm + 1
+		WebStfGrid.FixedRows = 1
+		For intJjf = 1 To intWbstFrm
+			WebStfGrid.set_TextMatrix(intJjf, 0, CStr(intJjf))
+			WebStfGrid.set_TextMatrix(intJjf, 1, IntBrcGrid.get_TextMatrix(intJjf, 1))
+		Next 
+	
+	End Sub
+	
+	Private Sub cmdRemAllIntBrc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemAllIntBrc.Click
+		'   Removes internal braces from the internal brace grid.
+
+		Dim intJjf As Short
+
+		If intIbrcFrm > 0 Then
+			txtText1.Visible = False
+			IntBrcGrid.FixedRows = 0
+			For intJjf = 1 To intIbrcFrm
+				' Each removal shifts the next brace up into row 1, so removing row 1 count times
+				' empties the list and leaves only header row 0.
+				IntBrcGrid.RemoveItem(1)
+			Next 
+			intIbrcFrm = 0
+		End If
+
+	End Sub
+	
+	Private Sub cmdRemAllExtBrc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemAllExtBrc.Click
+		'   Removes external braces from the external brace grid.
+
+		Dim intJjf As Short
+
+		If intEbrcFrm > 0 Then
+			txtText2.Visible = False
+			ExtBrcGrid.FixedRows = 0
+			For intJjf = 1 To intEbrcFrm
+				ExtBrcGrid.RemoveItem(1)
+			Next 
+			intEbrcFrm = 0
+		End If
+	
+	End Sub
+	
+	Private Sub cmdRemAllTplBrc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemAllTplBrc.Click
+		'   Removes temporary braces from the temporary braces grid.
+
+		Dim intJjf As Short
+	
+		If intTbrcFrm > 0 Then
+			txtText3.Visible = False
+			TplBrcGrid.FixedRows = 0
+			For intJjf = 1 To intTbrcFrm
+				TplBrcGrid.RemoveItem(1)
+			Next 
+			intTbrcFrm = 0
+		End If
+
+	End Sub
+	
+	Private Sub cmdRemAllWebStf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemAllWebStf.Click
+		'Removes web stiffeners from the web stiffeners grid.
+
+		Dim intJjf As Short
+
+		If intWbstFrm > 0 Then
+			txtText4.Visible = False
+			WebStfGrid.FixedRows = 0
+			For intJjf = 1 To intWbstFrm
+				WebStfGrid.RemoveItem(1)
+			Next 
+			intWbstFrm = 0
+		End If
+
+	End Sub
+	
+	Private Sub cmdremIntBrace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdremIntBrace.Click
+		'   Remove internal brace at brace # as entered in txtRemIntBrc
+		'   by the user.  Count of braces and correction of brace
+		'attribute numbers removes brace
+
+		Dim intJjf As Short
+
+		If txtRemIntBrc.Text = vbNullString Then Exit Sub
+		' Only numbers from 1 to the current brace count are accepted. Anything else just clears
+		' the entry box.
+		If CShort(txtRemIntBrc.Text) <= intIbrcFrm And CShort(txtRemIntBrc.Text) > 0 Then
+			txtText1.Visible = False
+			' FixedRows is dropped to 0 before RemoveItem so that even the last remaining data row
+			' can be removed. Row 0 is still the header row.
+			IntBrcGrid.FixedRows = 0
+			IntBrcGrid.RemoveItem(CShort(txtRemIntBrc.Text))
+			' Rows after the removed one shift up by one, so only their numbers in column 0 need
+			' rewriting. For example, with 5 braces and brace 2 removed, old rows 3 to 5 become
+			' rows 2 to 4 and are relabelled 2, 3 and 4.
+			For intJjf = CShort(txtRemIntBrc.Text) To intIbrcFrm - 1
+				IntBrcGrid.set_TextMatrix(intJjf, 0, CStr(intJjf))
+			Next 
+			intIbrcFrm = intIbrcFrm - 1
+			' The header is made fixed again only while at least one brace row remains below it.
+			If intIbrcFrm <> 0 Then IntBrcGrid.FixedRows = 1
+		End If
+		txtRemIntBrc.Text = vbNullString
+
+	End Sub
+	
+	Private Sub cmdRemExtBrace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemExtBrace.Click
+		'   Remove external brace at brace # as entered in txtRemExtBrc
+		'   by the user.  Count of braces and correction of brace
+		'attribute numbers removes brace
+
+		Dim intJjf As Short
+
+		If txtRemExtBrc.Text = vbNullString Then Exit Sub
+		If CShort(txtRemExtBrc.Text) <= intEbrcFrm And CShort(txtRemExtBrc.Text) > 0 Then
+			txtText2.Visible = False
+			ExtBrcGrid.FixedRows = 0
+			ExtBrcGrid.RemoveItem(CShort(txtRemExtBrc.Text))
+			For intJjf = CShort(txtRemExtBrc.Text) To intEbrcFrm - 1
+				ExtBrcGrid.set_TextMatrix(intJjf, 0, CStr(intJjf))
+			Next 
+			intEbrcFrm = intEbrcFrm - 1
+			If intEbrcFrm <> 0 Then ExtBrcGrid.FixedRows = 1
+		End If
+		txtRemExtBrc.Text = vbNullString
+
+	End Sub
+	
+	Private Sub cmdRemTplBrace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemTplBrace.Click
+		'   Remove temporary brace at brace # as entered in txtRemTplBrc
+		'   by the user.  Count of braces and correction of brace
+		'attribute numbers removes brace
+
+		Dim intJjf As Short
+
+		If txtRemTplBrc.Text = vbNullString Then Exit Sub
+		If CShort(txtRemTplBrc.Text) <= intTbrcFrm And CShort(txtRemTplBrc.Text) > 0 Then
+			txtText3.Visible = False
+			TplBrcGrid.FixedRows = 0
+			TplBrcGrid.RemoveItem(CShort(txtRemTplBrc.Text))
+			For intJjf = CShort(txtRemTplBrc.Text) To intTbrcFrm - 1
+				TplBrcGrid.set_TextMatrix(intJjf, 0, CStr(intJjf))
+			Next 
+			intTbrcFrm = intTbrcFrm - 1
+			If intTbrcFrm <> 0 Then TplBrcGrid.FixedRows = 1
+		End If
+		txtRemTplBrc.Text = vbNullString
+
+	End Sub
+	
+	Private Sub cmdremWebStf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdremWebStf.Click
+		'   Remove web stiffener at brace # as entered in txtRemWebStf
+		'   by the user.  Count of web stiffeners and correction of brace
+		'attribute numbers removes web stiffener
+
+		Dim intJjf As Short
+
+		If txtRemWebStf.Text = vbNullString Then Exit Sub
+		If CShort(txtRemWebStf.Text) <= intWbstFrm And CShort(txtRemWebStf.Text) > 0 Then
+			txtText4.Visible = False
+			WebStfGrid.FixedRows = 0
+			WebStfGrid.RemoveItem(CShort(txtRemWebStf.Text))
+			For intJjf = CShort(txtRemWebStf.Text) To intWbstFrm - 1
+				WebStfGrid.set_TextMatrix(intJjf, 0, CStr(intJjf))
+			Next 
+			intWbstFrm = intWbstFrm - 1
+			If intWbstFrm <> 0 Then WebStfGrid.FixedRows = 1
+		End If
+		txtRemWebStf.Text = vbNullString
+
+	End Sub
+
+End Class
