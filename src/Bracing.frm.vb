@@ -506,4 +506,15 @@ Partial Friend Class frmBracing
         txtText2.Text = Me.ExtBrcGrid.Text
         PositionTextBox2()
     End Sub
+    Private Sub txtText1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtText1.KeyDown
+        If MoveGridCell(IntBrcGrid, eventArgs.KeyCode) Then
+            IntBrcGrid_EnterCell(IntBrcGrid, New System.EventArgs())
+        End If
+    End Sub
+
+    Private Sub txtText2_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtText2.KeyDown
+        If MoveGridCell(ExtBrcGrid, eventArgs.KeyCode) Then
+            ExtBrcGrid_EnterCell(ExtBrcGrid, New System.EventArgs())
+        End If
+    End Sub
 End Class

@@ -264,6 +264,34 @@ Module Module1
         End If
     End Function
     ''' <summary>
+    ''' KeyDown of a grid's editing box: an arrow key moves the grid's current cell by one, within
+    ''' its data cells. Returns True when the cell moved, so the box can follow it as on EnterCell.
+    ''' </summary>
+    Function MoveGridCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal KeyCode As System.Windows.Forms.Keys) As Boolean
+        Dim intRow As Integer = grid.Row
+        Dim intCol As Integer = grid.Col
+
+        Select Case KeyCode
+            Case System.Windows.Forms.Keys.Up
+                intRow = intRow - 1
+            Case System.Windows.Forms.Keys.Down
+                intRow = intRow + 1
+            Case System.Windows.Forms.Keys.Left
+                intCol = intCol - 1
+            Case System.Windows.Forms.Keys.Right
+                intCol = intCol + 1
+            Case Else
+                Return False
+        End Select
+
+        If intRow < grid.FixedRows Or intRow >= grid.Rows Or intCol < grid.FixedCols Or intCol >= grid.Cols Then
+            Return False
+        End If
+        grid.Row = intRow
+        grid.Col = intCol
+        Return True
+    End Function
+    ''' <summary>
     ''' Drops only the apostrophe (39); every other key passes.
     ''' </summary>
     Function InputCharacter(ByRef intNumber As Short) As Short

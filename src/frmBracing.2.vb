@@ -147,7 +147,7 @@ Partial Friend Class frmBracing
             ' The top grid has five columns because each member has both a start and an end
             ' location.
             TplBrcGrid.Cols = 5
-            ExtBrcGrid.FixedCols = 1
+            TplBrcGrid.FixedCols = 1
 
             If intNofTplBrc = 0 Then
                 TplBrcGrid.Rows = 1

@@ -5,7 +5,6 @@ Partial Friend Class frmBracing
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
 #End Region 
-	Public Shared IsInitializing
 	
 	
 	''' <summary>
@@ -426,5 +425,16 @@ Partial Friend Class frmBracing
 		txtText4.Height = VB6.TwipsToPixelsY(WebStfGrid.CellHeight)
 		txtText4.Visible = True
 		txtText4.Focus()
+	End Sub
+	Private Sub txtText3_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtText3.KeyDown
+		If MoveGridCell(TplBrcGrid, eventArgs.KeyCode) Then
+			TplBrcGrid_EnterCell(TplBrcGrid, New System.EventArgs())
+		End If
+	End Sub
+
+	Private Sub txtText4_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtText4.KeyDown
+		If MoveGridCell(WebStfGrid, eventArgs.KeyCode) Then
+			WebStfGrid_EnterCell(WebStfGrid, New System.EventArgs())
+		End If
 	End Sub
 End Class

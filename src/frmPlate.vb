@@ -788,4 +788,21 @@ Partial Friend Class frmPlate
     Private Sub TpfGrid_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TpfGrid.Scroll
         txtText3.Visible = False
     End Sub
+    Private Sub txtText1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+        If MoveGridCell(WebGrid, eventArgs.KeyCode) Then
+            WebGrid_EnterCell(WebGrid, New System.EventArgs())
+        End If
+    End Sub
+
+    Private Sub txtText2_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+        If MoveGridCell(BtfGrid, eventArgs.KeyCode) Then
+            BtfGrid_EnterCell(BtfGrid, New System.EventArgs())
+        End If
+    End Sub
+
+    Private Sub txtText3_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+        If MoveGridCell(TpfGrid, eventArgs.KeyCode) Then
+            TpfGrid_EnterCell(TpfGrid, New System.EventArgs())
+        End If
+    End Sub
 End Class

@@ -238,6 +238,71 @@ Partial Friend Class frmPourSequence
         txtRemDeck.Text = vbNullString
     End Sub
 
+    ''' <summary>
+    ''' Checks the deck lengths, then each analysis's three cells, stopping at the first blank or
+    ''' non-numeric one; the lengths must add up to the bridge length within 0.1 ft. Then the
+    ''' analyses are stored from index 1 (run, deck), as ReadInputFile stores them.
+    ''' </summary>
+    Private Sub cmdSaveData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim intRuns, intDeck, intCol As Short
+        Dim dblTotLen As Double
+        Dim strCell As String
+
+        For intDeck = 1 To intDeckFrm
+            strCell = PourGrid.get_TextMatrix(intDeck + 1, 1)
+            If strCell = vbNullString Then
+                MsgBox("Missing length entry for Deck " & CStr(intDeck), 16, "Missing Input")
+                Exit Sub
+            ElseIf IsNumeric(strCell) = False Then
+                MsgBox("Please enter a real number for the length of Deck " & CStr(intDeck), 16, "Invalid Input")
+                Exit Sub
+            End If
+        Next intDeck
+
+        For intRuns = 1 To intRunsFrm
+            For intDeck = 1 To intDeckFrm
+                For intCol = 1 + intRuns * 3 - 2 To 1 + intRuns * 3
+                    strCell = PourGrid.get_TextMatrix(intDeck + 1, intCol)
+                    If strCell = vbNullString Then
+                        MsgBox("Missing " & PourGrid.get_TextMatrix(1, intCol) & " entry for Deck " & CStr(intDeck) & " of Analysis " & CStr(intRuns), 16, "Missing Input")
+                        Exit Sub
+                    ElseIf IsNumeric(strCell) = False Then
+                        MsgBox("Please enter a real number for the " & PourGrid.get_TextMatrix(1, intCol) & " of Deck " & CStr(intDeck) & " of Analysis " & CStr(intRuns), 16, "Invalid Input")
+                        Exit Sub
+                    End If
+                Next intCol
+            Next intDeck
+        Next intRuns
+
+        dblTotLen = 0
+        For intDeck = 1 To intDeckFrm
+            dblTotLen = dblTotLen + CDbl(PourGrid.get_TextMatrix(intDeck + 1, 1))
+        Next intDeck
+        If dblTotLen < dblLgbr - 0.1 Or dblTotLen > dblLgbr + 0.1 Then
+            MsgBox("The sum of the deck lengths is not equal to the bridge length", 16, "Invalid Input")
+            Exit Sub
+        End If
+
+        intNofRuns = intRunsFrm
+        intNofDeck = intDeckFrm
+        ReDim dblLenofPour(intNofDeck)
+        ReDim sngConcMod(intNofRuns, intNofDeck)
+        ReDim sngStdStf(intNofRuns, intNofDeck)
+        ReDim sngPourLoad(intNofRuns, intNofDeck)
+        For intDeck = 1 To intNofDeck
+            dblLenofPour(intDeck) = CDbl(PourGrid.get_TextMatrix(intDeck + 1, 1))
+            For intRuns = 1 To intNofRuns
+                sngConcMod(intRuns, intDeck) = CSng(PourGrid.get_TextMatrix(intDeck + 1, 1 + intRuns * 3 - 2))
+                sngStdStf(intRuns, intDeck) = CSng(PourGrid.get_TextMatrix(intDeck + 1, 1 + intRuns * 3 - 1))
+                sngPourLoad(intRuns, intDeck) = CSng(PourGrid.get_TextMatrix(intDeck + 1, 1 + intRuns * 3))
+            Next intRuns
+        Next intDeck
+        intSelfWt = chkSelfWeight.CheckState
+
+        frmPourSequence.DefInstance.DialogResult = System.Windows.Forms.DialogResult.OK
+        frmPourSequence.DefInstance.Close()
+    End Sub
+
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
         ' Destroy frmPourSequence
         frmPourSequence.DefInstance.Close()
@@ -314,5 +379,10 @@ Partial Friend Class frmPourSequence
     Private Sub PourGrid_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PourGrid.Scroll
         ' Make given text box invisible
         txtText1.Visible = False
+    End Sub
+    Private Sub txtText1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+        If MoveGridCell(PourGrid, eventArgs.KeyCode) Then
+            PourGrid_EnterCell(PourGrid, New System.EventArgs())
+        End If
     End Sub
 End Class

@@ -314,4 +314,9 @@ Friend Class frmStud
 		KeyAscii = InputInteger(KeyAscii)
 		If KeyAscii = 0 Then eventArgs.Handled = True
 	End Sub
+	Private Sub txtText1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+		If MoveGridCell(StudGrid, eventArgs.KeyCode) Then
+			StudGrid_EnterCell(StudGrid, New System.EventArgs())
+		End If
+	End Sub
 End Class

@@ -278,4 +278,9 @@ Friend Class frmSupport
 
         End Set
     End Property
+	Private Sub txtText1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtText1.KeyDown
+		If MoveGridCell(SupportGrid, eventArgs.KeyCode) Then
+			SupportGrid_EnterCell(SupportGrid, New System.EventArgs())
+		End If
+	End Sub
 End Class
