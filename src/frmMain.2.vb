@@ -243,6 +243,59 @@ Partial Friend Class frmMain
 
     End Sub
 
+    Public Sub mnuNewProject_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNewProject.Click
+
+        ' An empty project opens the input menus; Results wait for an analysis.
+        ClearData()
+        EnableProjectMenus()
+
+        Me.Refresh()
+
+    End Sub
+
+    Public Sub mnuOpenProject_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOpenProject.Click
+
+        'Set up the open dialog box to select the INP file to be read
+        Dim OpenFileDialog1 As New OpenFileDialog()
+
+        OpenFileDialog1.InitialDirectory = System.AppDomain.CurrentDomain.BaseDirectory
+        OpenFileDialog1.Title = "Open Project"
+        OpenFileDialog1.Filter = "DalroLin Input Files (*.inp)|*.inp"
+        OpenFileDialog1.FilterIndex = 2
+        OpenFileDialog1.RestoreDirectory = True
+
+        ' Cancel leaves the current project as it is.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ClearData()
+            strInputFile = OpenFileDialog1.FileName
+            ReadInputFile(strInputFile)
+            EnableProjectMenus()
+
+            Me.Refresh()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Enables what a project needs: saving, every input menu and Analysis. Results stay off.
+    ''' </summary>
+    Private Sub EnableProjectMenus()
+        mnuSaveProject.Enabled = True
+        mnuGeometry.Enabled = True
+        mnuPlate.Enabled = True
+        mnuBracing.Enabled = True
+        mnuSupports.Enabled = True
+        mnuStuds.Enabled = True
+        mnuPourSequence.Enabled = True
+        mnuAnalysis.Enabled = True
+        mnuResults.Enabled = False
+    End Sub
+
+    Public Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExit.Click
+        ' Closing runs frmMain_Closing, which asks to save unsaved changes.
+        Me.Close()
+    End Sub
+
     Public Sub mnuSaveProject_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveProject.Click
 
         'Set up the save dialog box to select the location for the INP file to be saved
