@@ -518,7 +518,8 @@ Module Module1
         Dim a, b As Short, c() As Integer
         FileOpen(2, strNameOfFile, OpenMode.Output)
         PrintLine(2, "prname")
-        PrintLine(2, strPrname)
+        ' Quoted as in PrepareInput, so that Input reads back a name with a comma whole.
+        PrintLine(2, ControlChars.Quote & strPrname & ControlChars.Quote)
         PrintLine(2)
         PrintLine(2, "ngird")
         PrintLine(2, intNgird)
@@ -1449,7 +1450,6 @@ Module Module1
         FileOpen(3, strNewPath & "utinp.txt", OpenMode.Output)
 
         PrintLine(3, "prname")
-        ' Only this file wraps the project name in double quotes; WriteInputFile writes it bare.
         PrintLine(3, ControlChars.Quote & strPrname & ControlChars.Quote)
         PrintLine(3)
         PrintLine(3, "ngird")
