@@ -51,15 +51,15 @@ Friend Class frmBucklingAnalysis
 
             ' cmdOkay has no DialogResult of its own, so the caller sees OK only because it is set
             ' here.
-            ActiveForm.DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
-            ActiveForm.Close()
+            Me.Close()
         End If
 
     End Sub
 
     Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
-        ActiveForm.Close()
+        Me.Close()
     End Sub
 
     Private Sub txtNofEigen_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtNofEigen.KeyPress

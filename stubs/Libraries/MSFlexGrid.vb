@@ -274,7 +274,7 @@ Namespace AxMSFlexGridLib
         ' Fixed rows stay at the top; the other rows move up by the scrolled rows.
         Private Function RowTop(ByVal Row As Integer) As Integer
             If Row < mFixedRows Then Return Row * RowHeight
-            Return (Row - TopRow) * RowHeight
+            Return (Row - TopRow + mFixedRows) * RowHeight
         End Function
 
         Private Function VisibleRows() As Integer
