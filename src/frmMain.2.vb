@@ -407,7 +407,7 @@ Partial Friend Class frmMain
         CheckEntry()
 
         Dim strDalroLin As String
-        Dim intExitCode As Integer
+        Dim intExitCode As Integer = -1
 
         If blnCorrectInput = True Then
 
@@ -456,14 +456,13 @@ Partial Friend Class frmMain
 
     Public Sub mnuBucklingAnalysis_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBucklingAnalysis.Click
 
-
-        blnBuckle = True
-
         Dim strDalroLin As String
-        Dim intExitCode As Integer
+        Dim intExitCode As Integer = -1
 
         ' Cancelling the buckling dialog runs nothing and leaves the Results menu as it was.
         If frmBucklingAnalysis.DefInstance.ShowDialog() = Windows.Forms.DialogResult.OK Then
+
+            blnBuckle = True
 
             Me.DefInstance.mnuResults.Enabled = False
             CheckEntry()
@@ -512,7 +511,7 @@ Partial Friend Class frmMain
 
         End If
 
-        frmPourSequence.DefInstance.Dispose()
+        frmBucklingAnalysis.DefInstance.Dispose()
         Me.DefInstance.Focus()
 
     End Sub

@@ -23,25 +23,35 @@ Friend NotInheritable Class DialogAnswer
     End Sub
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
-        If Steps.Count = 0 Then Return
         For Each dialog As Form In Application.OpenForms
             If Not dialog.Modal OrElse Not dialog.Visible OrElse Answered.Contains(dialog) Then Continue For
             Answered.Add(dialog)
             Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If message IsNot Nothing Then Messages.Add(CStr(message.GetValue(dialog)))
-            Dim [step] As Object = Steps.Dequeue()
-            If TypeOf [step] Is Action(Of Form) Then
-                DirectCast([step], Action(Of Form))(dialog)
-            Else
-                If FileName IsNot Nothing Then
-                    For Each box As ComboBox In Find(Of ComboBox)(dialog)
-                        If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = FileName
-                    Next
-                End If
-                Find(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = CStr([step])).PerformClick()
+            ' A dialog that no step expects (an error, say) is noted and closed, so no test hangs.
+            If Steps.Count = 0 Then
+                Messages.Add("Unexpected: " & dialog.Text)
+                dialog.Close()
+                Return
             End If
+            ' The step runs after this tick, so a dialog that it opens in turn gets answered too.
+            Dim [step] As Object = Steps.Dequeue()
+            dialog.BeginInvoke(New MethodInvoker(Sub() Answer(dialog, [step])))
             Return
         Next
+    End Sub
+
+    Private Sub Answer(ByVal dialog As Form, ByVal [step] As Object)
+        If TypeOf [step] Is Action(Of Form) Then
+            DirectCast([step], Action(Of Form))(dialog)
+            Return
+        End If
+        If FileName IsNot Nothing Then
+            For Each box As ComboBox In Find(Of ComboBox)(dialog)
+                If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = FileName
+            Next
+        End If
+        Find(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = CStr([step])).PerformClick()
     End Sub
 
     Friend Shared Function Find(Of T As Control)(ByVal parent As Control) As List(Of T)

@@ -7,10 +7,9 @@ Imports AxMSFlexGridLib
 Public Class InputDialogTests
     Private ReadOnly Main As frmMain = frmMain.DefInstance
 
-    ' Runs work on the dialog after the answering timer's tick: Mono's timer does not tick inside
-    ' its own handler, so the message boxes that work raises are answered only after it.
+    ' A step that works on the dialog as its own form type.
     Private Shared Function Fill(Of T As Form)(ByVal work As Action(Of T)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() work(DirectCast(f, T))))
+        Return Sub(f) work(DirectCast(f, T))
     End Function
 
     ' Makes the cells from (row, col) on current in turn and retypes each in the box over it.
@@ -271,13 +270,19 @@ Public Class InputDialogTests
             Assert.Equal({"Please enter the number of modes", "Please enter a real number for the number of modes",
                           "Please enter a number between one and five", "Please enter Project Name"}, answer.Messages)
         End Using
+        ' Cancel keeps the last analysis's kind, and the dialog is let go.
+        blnBuckle = False
+        Dim shown As Form = Nothing
         Using answer As New DialogAnswer(Fill(Of frmBucklingAnalysis)(Sub(b)
+                                                                          shown = b
                                                                           b.txtNofEigen.Text = "2"
                                                                           b.cmdCancel.PerformClick()
                                                                       End Sub))
             Main.mnuBucklingAnalysis_Click(Nothing, Nothing)
         End Using
         Assert.Equal(4, intNofEigvecs)
+        Assert.False(blnBuckle)
+        Assert.True(shown.IsDisposed)
     End Sub
 
     <Fact>
