@@ -21,6 +21,21 @@ Public Class AnalysisTests
         ReadInputFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", name & ".inp"))
     End Sub
 
+    ''' <summary>
+    ''' Analyses a sample project as the Analysis menu does, but runs the dalmenix.exe stand-in
+    ''' inside the test host (under which no dialog can show after a child process), for the
+    ''' Results windows' tests.
+    ''' </summary>
+    Friend Shared Sub Analyse(ByVal name As String, ByVal buckle As Boolean)
+        OpenProject(name)
+        blnBuckle = buckle
+        intNofEigvecs = 2
+        CheckEntry()
+        PrepareInput()
+        Dim solver As Reflection.Assembly = Reflection.Assembly.LoadFrom(AppDomain.CurrentDomain.BaseDirectory & "dalmenix.exe")
+        Assert.Equal(0, solver.EntryPoint.Invoke(Nothing, Nothing))
+    End Sub
+
     ' Runs Analysis > Linear Analysis, which is to show no message.
     Friend Shared Sub RunLinear()
         Using answer As New DialogAnswer()
