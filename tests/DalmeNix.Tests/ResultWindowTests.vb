@@ -1,0 +1,157 @@
+''' <summary>
+''' The Results windows, each opened through its menu on a sample project analysed in-process,
+''' its buttons clicked as a user would; a plot's chart is looked at before it is closed.
+''' </summary>
+Public Class ResultWindowTests
+    Private ReadOnly Main As frmMain = frmMain.DefInstance
+    ' An assertion that fails inside a dialog step is kept here and thrown once the dialog is shut.
+    Private Failure As Exception
+
+    ' A step that does what it says to the window of type T, then closes it.
+    Private Function Look(Of T As Form)(ByVal act As Action(Of T)) As Action(Of Form)
+        Return Sub(dialog As Form)
+                   Try
+                       act(DirectCast(dialog, T))
+                   Catch ex As Exception
+                       If Failure Is Nothing Then Failure = ex
+                   End Try
+                   dialog.Close()
+               End Sub
+    End Function
+
+    Private Sub Open(ByVal menu As EventHandler, ByVal ParamArray steps() As Object)
+        Using answer As New DialogAnswer(steps)
+            menu(Nothing, Nothing)
+            Assert.Empty(answer.Messages)
+        End Using
+        If Failure IsNot Nothing Then Throw Failure
+    End Sub
+
+    ' Checks the chart that a plot button shows: title, axis titles, run legend, location labels
+    ' and the value of the last run at the last location.
+    Private Function Chart(ByVal title As String, ByVal yTitle As String, ByVal rows As Integer, ByVal last As Func(Of Single)) As Action(Of Form)
+        Return Look(Of frmGraph1)(Sub(graph)
+                                      With graph.MSChart1
+                                          Assert.Equal(title, .Title.Text)
+                                          Assert.Equal("Location (ft)", .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).AxisTitle.Text)
+                                          Assert.Equal(yTitle, .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY).AxisTitle.Text)
+                                          Assert.Equal(intOutNofRuns, CInt(.ColumnCount))
+                                          Assert.Equal(rows, CInt(.RowCount))
+                                          .Column = CShort(intOutNofRuns)
+                                          .Row = CShort(rows)
+                                          Assert.Equal("Run " & intOutNofRuns, .ColumnLabel)
+                                          Assert.Equal(CStr((rows - 1) * 2), .RowLabel)
+                                          Assert.Equal(last(), CDbl(.Data), 4)
+                                      End With
+                                  End Sub)
+    End Function
+
+    <Fact>
+    Public Sub DeflectionsTablesAndPlots()
+        AnalysisTests.Analyse("OneGirderStraight", False)
+        Open(AddressOf Main.mnuDeflections_Click,
+             Look(Of frmDeflections)(Sub(w)
+                                         w.cmdIncDeflect.PerformClick()
+                                         Assert.Equal("Incremental Deflections (in)", w.lblDeflect.Text)
+                                         Assert.Equal("50", w.DeflectionGrid.get_TextMatrix(26, 0))
+                                         Assert.Equal(CStr(sngIncDeflect(2, 26)), w.DeflectionGrid.get_TextMatrix(26, 2))
+                                         w.cmdTotDeflect.PerformClick()
+                                         Assert.Equal(CStr(sngTotDeflect(2, 26)), w.DeflectionGrid.get_TextMatrix(26, 2))
+                                         w.cmdPlotIncDeflect.PerformClick()
+                                         w.cmdPlotTotDeflect.PerformClick()
+                                     End Sub),
+             Chart("Incremental Deflections", "Deflection (in)", intCsec, Function() sngIncDeflect(intOutNofRuns, intCsec)),
+             Chart("Total Deflections", "Deflection (in)", intCsec, Function() sngTotDeflect(intOutNofRuns, intCsec)))
+    End Sub
+
+    <Fact>
+    Public Sub RotationsOfCurvedGirders()
+        AnalysisTests.Analyse("TwoGirdersCurved", False)
+        Open(AddressOf Main.mnuCsecRot_Click,
+             Look(Of frmRotations)(Sub(w)
+                                       w.cmdIncRotation.PerformClick()
+                                       Assert.Equal(CStr(sngIncRotation(2, 26)), w.RotationGrid.get_TextMatrix(26, 2))
+                                       w.cmdTotRotation.PerformClick()
+                                       Assert.Equal("Total Rotations (rad)", w.lblRotation.Text)
+                                       Assert.NotEqual("0", w.RotationGrid.get_TextMatrix(26, 2))
+                                       Assert.Equal(CStr(sngTotRotation(2, 26)), w.RotationGrid.get_TextMatrix(26, 2))
+                                       w.cmdPlotTotRotation.PerformClick()
+                                   End Sub),
+             Chart("Total Rotations", "Rotation (rad)", intCsec, Function() sngTotRotation(intOutNofRuns, intCsec)))
+    End Sub
+
+    <Fact>
+    Public Sub CrossSectionalForcesFollowTheOption()
+        AnalysisTests.Analyse("OneGirderStraight", False)
+        Open(AddressOf Main.mnuCSecForces_Click,
+             Look(Of frmCsecForces)(Sub(w)
+                                        w.cmdTabMoment.PerformClick()
+                                        Assert.Equal(CStr(sngIncMoment(2, 26)), w.CsecForGrid.get_TextMatrix(26, 2))
+                                        w.optTotal.Checked = True
+                                        Assert.Equal("Total Moment (kip-ft)", w.lblCsecFor.Text)
+                                        Assert.Equal(CStr(sngTotMoment(2, 26)), w.CsecForGrid.get_TextMatrix(26, 2))
+                                        w.cmdTabShear.PerformClick()
+                                        Assert.Equal(CStr(sngTotShear(2, 5)), w.CsecForGrid.get_TextMatrix(5, 2))
+                                        w.cmdPlotShear.PerformClick()
+                                    End Sub),
+             Chart("Total Shear Force Diagram", "Shear Force (kips)", intCsec, Function() -sngTotShear(intOutNofRuns, intCsec)))
+    End Sub
+
+    <Fact>
+    Public Sub StressesAtAChosenPoint()
+        AnalysisTests.Analyse("OneGirderStraight", False)
+        Open(AddressOf Main.mnuStress_Click,
+             Look(Of frmStress)(Sub(w)
+                                    Assert.Equal(26, w.cboPoint.Items.Count)
+                                    w.cboPoint.SelectedIndex = 4
+                                    w.cmdTabNormal.PerformClick()
+                                    Assert.Equal("Incremental Normal Stress (ksi), Point 5", w.lblStress.Text)
+                                    Assert.Equal("5", w.StressGrid.get_TextMatrix(3, 0))
+                                    Assert.NotEqual("0", w.StressGrid.get_TextMatrix(3, 2))
+                                    Assert.Equal(CStr(sngIncStress(1, 2, 3, 5)), w.StressGrid.get_TextMatrix(3, 2))
+                                    w.optTotal.Checked = True
+                                    w.cmdTabShear.PerformClick()
+                                    Assert.Equal(CStr(sngTotStress(2, 2, intCsec - 1, 5)), w.StressGrid.get_TextMatrix(intCsec - 1, 2))
+                                End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub SupportReactionsOfOneGirder()
+        AnalysisTests.Analyse("OneGirderStraight", False)
+        Open(AddressOf Main.mnuReactions_Click,
+             Look(Of frmReactions)(Sub(w)
+                                       Assert.Equal(CStr(sngIncReactions(2, 1, 1)), w.ReactionGrid.get_TextMatrix(1, 2))
+                                       w.optTotal.Checked = True
+                                       Assert.Equal(CStr(sngTotReactions(2, intNofSupport, 1)), w.ReactionGrid.get_TextMatrix(intNofSupport, 2))
+                                   End Sub))
+    End Sub
+
+    ' After a buckling analysis only the totals are offered; two girders take their own paths.
+    <Fact>
+    Public Sub AfterBucklingTwoGirdersShowTotals()
+        AnalysisTests.Analyse("TwoGirdersCurved", True)
+        Open(AddressOf Main.mnuDeflections_Click,
+             Look(Of frmDeflections)(Sub(w)
+                                         Assert.False(w.cmdIncDeflect.Enabled Or w.cmdPlotIncDeflect.Enabled)
+                                         w.cmdTotDeflect.PerformClick()
+                                         Assert.Equal("Deflections Prior to Buckling (in)", w.lblDeflect.Text)
+                                         Assert.Equal(CStr(sngTotDeflect(2, 26)), w.DeflectionGrid.get_TextMatrix(26, 2))
+                                     End Sub))
+        Open(AddressOf Main.mnuStress_Click,
+             Look(Of frmStress)(Sub(w)
+                                    Assert.Equal(52, w.cboPoint.Items.Count)
+                                    Assert.False(w.optIncremental.Enabled Or w.optTotal.Enabled)
+                                    w.cboPoint.SelectedIndex = 39
+                                    w.cmdTabNormal.PerformClick()
+                                    Assert.Equal("Normal Stress (ksi) Prior to Buckling, Point 40", w.lblStress.Text)
+                                    Assert.NotEqual("0", w.StressGrid.get_TextMatrix(3, 2))
+                                    Assert.Equal(CStr(sngTotStress(1, 2, 3, 40)), w.StressGrid.get_TextMatrix(3, 2))
+                                End Sub))
+        Open(AddressOf Main.mnuReactions_Click,
+             Look(Of frmReactions)(Sub(w)
+                                       Assert.Equal("Total Reactions (kips)", w.lblReactions.Text)
+                                       Assert.Equal("Inside", w.ReactionGrid.get_TextMatrix(1, 4))
+                                       Assert.Equal(CStr(sngTotReactions(2, 1, 2)), w.ReactionGrid.get_TextMatrix(2, 4))
+                                   End Sub))
+    End Sub
+End Class
