@@ -75,6 +75,8 @@ Namespace AxMSFlexGridLib
         Private mCol As Integer = 1
         Private TopRow As Integer
         Private ReadOnly ScrollBar As New VScrollBar
+        Private LeftCol As Integer
+        Private ReadOnly ColScrollBar As New HScrollBar
 
         Public Sub New()
             TextMatrix = New TextMatrixCells(Me)
@@ -85,6 +87,10 @@ Namespace AxMSFlexGridLib
             ScrollBar.Visible = False
             AddHandler ScrollBar.Scroll, AddressOf ScrollBar_Scroll
             Controls.Add(ScrollBar)
+            ColScrollBar.Dock = DockStyle.Bottom
+            ColScrollBar.Visible = False
+            AddHandler ColScrollBar.Scroll, AddressOf ColScrollBar_Scroll
+            Controls.Add(ColScrollBar)
             Cols = 2
             Rows = 2
         End Sub
@@ -199,7 +205,7 @@ Namespace AxMSFlexGridLib
 
         Public Sub set_ColWidth(ByVal Col As Integer, ByVal Value As Integer)
             ColWidths(Col) = Value
-            Invalidate()
+            Changed()
         End Sub
 
         ''' <summary>Adds a row of tab-separated cells at the end, or before row Index.</summary>
@@ -263,10 +269,11 @@ Namespace AxMSFlexGridLib
             End While
         End Sub
 
+        ' Fixed columns stay at the left; the other columns move left by the scrolled columns.
         Private Function ColumnLeft(ByVal Col As Integer) As Integer
             Dim x As Integer
             For c As Integer = 0 To Col - 1
-                x += ColWidths(c)
+                If c < mFixedCols OrElse c >= LeftCol Then x += ColWidths(c)
             Next
             Return x
         End Function
@@ -290,7 +297,21 @@ Namespace AxMSFlexGridLib
                 ScrollBar.Maximum = scrollable
             End If
             TopRow = mFixedRows + If(scrollable > 0, Math.Min(ScrollBar.Value, scrollable), 0)
+            Dim hidden As Integer = If(System.Linq.Enumerable.Sum(ColWidths) > Microsoft.VisualBasic.Compatibility.VB6.PixelsToTwipsX(ClientSize.Width), mCols - mFixedCols - 1, 0)
+            ColScrollBar.Visible = hidden > 0
+            If hidden > 0 Then
+                ColScrollBar.Minimum = 0
+                ColScrollBar.LargeChange = 1
+                ColScrollBar.Maximum = hidden
+            End If
+            LeftCol = mFixedCols + If(hidden > 0, Math.Min(ColScrollBar.Value, hidden), 0)
             Invalidate()
+        End Sub
+
+        Private Sub ColScrollBar_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
+            LeftCol = mFixedCols + e.NewValue
+            Invalidate()
+            RaiseEvent Scroll(Me, EventArgs.Empty)
         End Sub
 
         Private Sub ScrollBar_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
@@ -321,6 +342,7 @@ Namespace AxMSFlexGridLib
             For r As Integer = 0 To Cells.Count - 1
                 If r >= mFixedRows AndAlso r < TopRow Then Continue For
                 For c As Integer = 0 To mCols - 1
+                    If c >= mFixedCols AndAlso c < LeftCol Then Continue For
                     Dim box As Rectangle = CellBounds(r, c)
                     If r < mFixedRows OrElse c < mFixedCols Then
                         e.Graphics.FillRectangle(SystemBrushes.Control, box)
@@ -345,7 +367,7 @@ Namespace AxMSFlexGridLib
             MyBase.OnMouseDown(e)
             For r As Integer = mFixedRows To Cells.Count - 1
                 If r < TopRow Then Continue For
-                For c As Integer = mFixedCols To mCols - 1
+                For c As Integer = LeftCol To mCols - 1
                     If CellBounds(r, c).Contains(e.Location) Then
                         mRow = r
                         mCol = c
