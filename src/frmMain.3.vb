@@ -5,7 +5,7 @@ Imports Microsoft.Office.Interop
 Partial Friend Class frmMain
     Inherits System.Windows.Forms.Form
 #Region "Menu controls"
-	Private Sub mnuExport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExport.Click
+	Public Sub mnuExport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExport.Click
         Dim intOffSet As Short
         Dim sngTempArrayTension, sngTempArrayComp, sngTempArrayUStress, sngTempArrayCStress As Single(,,)
         Dim sngTempArrayTensionB, sngTempArrayCompB, sngTempArrayUStressB, sngTempArrayCStressB As Single(,,)
