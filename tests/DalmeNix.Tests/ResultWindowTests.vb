@@ -154,4 +154,105 @@ Public Class ResultWindowTests
                                        Assert.Equal(CStr(sngTotReactions(2, 1, 2)), w.ReactionGrid.get_TextMatrix(2, 4))
                                    End Sub))
     End Sub
+    ' Checks the bar chart of a brace plot: title, axis titles and the value of the last run for
+    ' the last brace.
+    Private Function BarChart(ByVal title As String, ByVal xTitle As String, ByVal braces As Integer, ByVal last As Func(Of Single)) As Action(Of Form)
+        Return Look(Of frmGraph1)(Sub(graph)
+                                      With graph.MSChart1
+                                          Assert.Equal(MSChart20Lib.VtChChartType.VtChChartType2dBar, .chartType)
+                                          Assert.Equal(title, .Title.Text)
+                                          Assert.Equal(xTitle, .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).AxisTitle.Text)
+                                          Assert.Equal("Axial Force (kips)", .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY).AxisTitle.Text)
+                                          Assert.Equal(braces, CInt(.RowCount))
+                                          .Column = CShort(intOutNofRuns)
+                                          .Row = CShort(braces)
+                                          Assert.Equal(CStr(braces), .RowLabel)
+                                          Assert.Equal(last(), CDbl(.Data), 4)
+                                      End With
+                                  End Sub)
+    End Function
+
+    <Fact>
+    Public Sub InternalBraceForcesOfAChosenMember()
+        AnalysisTests.Analyse("TwoGirdersCurved", False)
+        Open(AddressOf Main.mnuInternalBrc_Click,
+             Look(Of frmInternalBrace)(Sub(w)
+                                           Assert.Equal(4, w.lstMember.Items.Count)
+                                           w.lstMember.SelectedIndex = 1
+                                           w.cmdTabIncFor.PerformClick()
+                                           Assert.Equal("Incremental Forces in Member 2 (kips)", w.lblIntBrc.Text)
+                                           Assert.Equal(intOutNofIntBrc + 1, CInt(w.IntForGrid.Rows))
+                                           Assert.NotEqual("0", w.IntForGrid.get_TextMatrix(1, 5))
+                                           Assert.Equal(CStr(sngIncIntBrcF(2, 1, 2)), w.IntForGrid.get_TextMatrix(1, 5))
+                                           w.cmdTabTotFor.PerformClick()
+                                           Assert.Equal(CStr(sngTotIntBrcF(2, intOutNofIntBrc, 2)), w.IntForGrid.get_TextMatrix(intOutNofIntBrc, 5))
+                                           w.cmdPlotIncFor.PerformClick()
+                                       End Sub),
+             BarChart("Incremental Internal Brace Forces in Member 2", "Brace Number", intOutNofIntBrc, Function() sngIncIntBrcF(intOutNofRuns, intOutNofIntBrc, 2)))
+    End Sub
+    <Fact>
+    Public Sub ExternalAndTopLateralBraceForcesAfterBuckling()
+        AnalysisTests.Analyse("TwoGirdersCurved", True)
+        Open(AddressOf Main.mnuExternalBrc_Click,
+             Look(Of frmExternalBrace)(Sub(w)
+                                           Assert.Equal(5, w.lstMember.Items.Count)
+                                           Assert.False(w.cmdTabIncFor.Enabled Or w.cmdPlotIncFor.Enabled)
+                                           w.lstMember.SelectedIndex = 3
+                                           w.cmdTabTotFor.PerformClick()
+                                           Assert.Equal("Pre-Buckling Forces in Member 4 (kips)", w.lblExtBrc.Text)
+                                           Assert.NotEqual("0", w.ExtForGrid.get_TextMatrix(1, 3 + intOutNofRuns))
+                                           Assert.Equal(CStr(sngTotExtBrcF(intOutNofRuns, 1, 4)), w.ExtForGrid.get_TextMatrix(1, 3 + intOutNofRuns))
+                                           w.cmdPlotTotFor.PerformClick()
+                                       End Sub),
+             BarChart("Pre-Buckling External Brace Forces in Member 4", "Brace Number", intOutNofExtBrc, Function() sngTotExtBrcF(intOutNofRuns, intOutNofExtBrc, 4)))
+        Open(AddressOf Main.mnuTopLateral_Click,
+             Look(Of frmTopLateral)(Sub(w)
+                                        Assert.False(w.cmdIncForces.Enabled Or w.cmdPlotIncFor.Enabled)
+                                        w.cmdTotForces.PerformClick()
+                                        Assert.Equal("Pre-Buckling Forces (kips)", w.lblTopLtrFor.Text)
+                                        Assert.NotEqual("0", w.TplForGrid.get_TextMatrix(intOutNofTplBrc, 4 + intOutNofRuns))
+                                        Assert.Equal(CStr(sngTotTplFor(intOutNofRuns, intOutNofTplBrc)), w.TplForGrid.get_TextMatrix(intOutNofTplBrc, 4 + intOutNofRuns))
+                                        w.cmdPlotTotFor.PerformClick()
+                                    End Sub),
+             BarChart("Pre-Buckling Axial Forces In Top Lateral Members", "Member Number", intOutNofTplBrc, Function() sngTotTplFor(intOutNofRuns, intOutNofTplBrc)))
+    End Sub
+
+    ' Where the window shows the buckled shape in red, in its client area.
+    Private Shared Function RedPixels(ByVal w As Form) As HashSet(Of Point)
+        Dim area As Rectangle = w.RectangleToScreen(w.ClientRectangle)
+        Dim found As New HashSet(Of Point)
+        Using shot As New Bitmap(area.Width, area.Height), g As Graphics = Graphics.FromImage(shot)
+            g.CopyFromScreen(area.Location, Point.Empty, area.Size)
+            For x As Integer = 0 To area.Width - 1
+                For y As Integer = 0 To area.Height - 1
+                    If shot.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then found.Add(New Point(x, y))
+                Next
+            Next
+        End Using
+        Return found
+    End Function
+
+    ' At 0 ft the flanges are held; at 64 ft the second mode of the first run moves them.
+    <Fact>
+    Public Sub BuckledShapeOfOneAndOfTwoGirders()
+        For Each project As String In {"OneGirderStraight", "TwoGirdersCurved"}
+            AnalysisTests.Analyse(project, True)
+            Open(AddressOf Main.mnuBuckledShape_Click,
+                 Look(Of frmBuckledShape)(Sub(w)
+                                              Assert.Equal(intOutNofRuns, w.lstAnalysis.Items.Count)
+                                              Assert.Equal(intCsec, w.lstLocation.Items.Count)
+                                              w.lstAnalysis.SelectedIndex = 1
+                                              Assert.Equal(CStr(sngEigenVecs(2, 2)), w.lstEigenvalue.Items(1))
+                                              w.lstAnalysis.SelectedIndex = 0
+                                              Assert.Equal(CStr(sngEigenVecs(1, 2)), w.lstEigenvalue.Items(1))
+                                              w.lstEigenvalue.SelectedIndex = 1
+                                              Dim held As HashSet(Of Point) = RedPixels(w)
+                                              w.lstLocation.SelectedIndex = 32
+                                              Assert.Equal("Second Mode Buckled Shape for Analysis 1 at 64 Feet", w.lblBuckle.Text)
+                                              Dim buckled As HashSet(Of Point) = RedPixels(w)
+                                              Assert.True(held.Count > 100 And buckled.Count > 100)
+                                              Assert.False(held.SetEquals(buckled))
+                                          End Sub))
+        Next
+    End Sub
 End Class
