@@ -34,6 +34,14 @@ Partial Friend Class frmMain
 
 #End Region ' SubMain
 
+    ' Mono puts a form on screen only after its Load returns, so the Show that opens frmMain_Load
+    ' would change nothing; hidden first, the form is put on screen by that Show, before the
+    ' licence step.
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        Me.Visible = False
+        MyBase.OnLoad(e)
+    End Sub
+
 #Region " Constructors "
 
     Public Sub New()
