@@ -248,6 +248,7 @@ Partial Friend Class frmPourSequence
         Dim dblTotLen As Double
         Dim strCell As String
 
+        dblTotLen = 0
         For intDeck = 1 To intDeckFrm
             strCell = PourGrid.get_TextMatrix(intDeck + 1, 1)
             If strCell = vbNullString Then
@@ -257,6 +258,7 @@ Partial Friend Class frmPourSequence
                 MsgBox("Please enter a real number for the length of Deck " & CStr(intDeck), 16, "Invalid Input")
                 Exit Sub
             End If
+            dblTotLen = dblTotLen + CDbl(strCell)
         Next intDeck
 
         For intRuns = 1 To intRunsFrm
@@ -274,10 +276,6 @@ Partial Friend Class frmPourSequence
             Next intDeck
         Next intRuns
 
-        dblTotLen = 0
-        For intDeck = 1 To intDeckFrm
-            dblTotLen = dblTotLen + CDbl(PourGrid.get_TextMatrix(intDeck + 1, 1))
-        Next intDeck
         If dblTotLen < dblLgbr - 0.1 Or dblTotLen > dblLgbr + 0.1 Then
             MsgBox("The sum of the deck lengths is not equal to the bridge length", 16, "Invalid Input")
             Exit Sub

@@ -78,6 +78,7 @@ Friend Class frmStress
 	''' </summary>
 	Private Sub TabulateStress(ByVal intGroup As Short, ByVal strTitle As String)
 		Dim i, row, col, intPoint As Short
+		Dim sngStress(,,,) As Single = If(optTotal.Checked, sngTotStress, sngIncStress)
 
 		intPoint = cboPoint.SelectedIndex + 1
 		If optIncremental.Checked Then
@@ -103,11 +104,7 @@ Friend Class frmStress
 		For row = 1 To intCsec - 1
 			StressGrid.set_TextMatrix(row, 0, CStr(2 * row - 1))
 			For col = 1 To intOutNofRuns
-				If optIncremental.Checked Then
-					StressGrid.set_TextMatrix(row, col, CStr(sngIncStress(intGroup, col, row, intPoint)))
-				ElseIf optTotal.Checked Then
-					StressGrid.set_TextMatrix(row, col, CStr(sngTotStress(intGroup, col, row, intPoint)))
-				End If
+				StressGrid.set_TextMatrix(row, col, CStr(sngStress(intGroup, col, row, intPoint)))
 			Next
 		Next
 	End Sub

@@ -289,24 +289,21 @@ Namespace AxMSFlexGridLib
         End Function
 
         Private Sub Changed()
-            Dim scrollable As Integer = Cells.Count - mFixedRows - VisibleRows()
-            ScrollBar.Visible = scrollable > 0
-            If scrollable > 0 Then
-                ScrollBar.Minimum = 0
-                ScrollBar.LargeChange = 1
-                ScrollBar.Maximum = scrollable
-            End If
-            TopRow = mFixedRows + If(scrollable > 0, Math.Min(ScrollBar.Value, scrollable), 0)
+            TopRow = mFixedRows + Scrolled(ScrollBar, Cells.Count - mFixedRows - VisibleRows())
             Dim hidden As Integer = If(System.Linq.Enumerable.Sum(ColWidths) > Microsoft.VisualBasic.Compatibility.VB6.PixelsToTwipsX(ClientSize.Width), mCols - mFixedCols - 1, 0)
-            ColScrollBar.Visible = hidden > 0
-            If hidden > 0 Then
-                ColScrollBar.Minimum = 0
-                ColScrollBar.LargeChange = 1
-                ColScrollBar.Maximum = hidden
-            End If
-            LeftCol = mFixedCols + If(hidden > 0, Math.Min(ColScrollBar.Value, hidden), 0)
+            LeftCol = mFixedCols + Scrolled(ColScrollBar, hidden)
             Invalidate()
         End Sub
+
+        ' Shows the bar while rows or columns are hidden, and returns how many it has scrolled past.
+        Private Shared Function Scrolled(ByVal bar As ScrollBar, ByVal hidden As Integer) As Integer
+            bar.Visible = hidden > 0
+            If hidden <= 0 Then Return 0
+            bar.Minimum = 0
+            bar.LargeChange = 1
+            bar.Maximum = hidden
+            Return Math.Min(bar.Value, hidden)
+        End Function
 
         Private Sub ColScrollBar_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs)
             LeftCol = mFixedCols + e.NewValue
