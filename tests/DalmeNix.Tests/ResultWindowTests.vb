@@ -27,23 +27,34 @@ Public Class ResultWindowTests
         If Failure IsNot Nothing Then Throw Failure
     End Sub
 
-    ' Checks the chart that a plot button shows: title, axis titles, run legend, location labels
-    ' and the value of the last run at the last location.
-    Private Function Chart(ByVal title As String, ByVal yTitle As String, ByVal rows As Integer, ByVal last As Func(Of Single)) As Action(Of Form)
+    ' Checks the chart that a plot button shows: type, title, axis titles, run legend, the label
+    ' of the last point and the value of the last run there.
+    Private Function Plot(ByVal type As MSChart20Lib.VtChChartType, ByVal title As String, ByVal xTitle As String, ByVal yTitle As String, ByVal rows As Integer, ByVal lastLabel As String, ByVal last As Func(Of Single)) As Action(Of Form)
         Return Look(Of frmGraph1)(Sub(graph)
                                       With graph.MSChart1
+                                          Assert.Equal(type, .chartType)
                                           Assert.Equal(title, .Title.Text)
-                                          Assert.Equal("Location (ft)", .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).AxisTitle.Text)
+                                          Assert.Equal(xTitle, .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).AxisTitle.Text)
                                           Assert.Equal(yTitle, .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY).AxisTitle.Text)
                                           Assert.Equal(intOutNofRuns, CInt(.ColumnCount))
                                           Assert.Equal(rows, CInt(.RowCount))
                                           .Column = CShort(intOutNofRuns)
                                           .Row = CShort(rows)
                                           Assert.Equal("Run " & intOutNofRuns, .ColumnLabel)
-                                          Assert.Equal(CStr((rows - 1) * 2), .RowLabel)
+                                          Assert.Equal(lastLabel, .RowLabel)
                                           Assert.Equal(last(), CDbl(.Data), 4)
                                       End With
                                   End Sub)
+    End Function
+
+    ' A line chart along the girder, a point every 2 ft.
+    Private Function Chart(ByVal title As String, ByVal yTitle As String, ByVal rows As Integer, ByVal last As Func(Of Single)) As Action(Of Form)
+        Return Plot(MSChart20Lib.VtChChartType.VtChChartType2dLine, title, "Location (ft)", yTitle, rows, CStr((rows - 1) * 2), last)
+    End Function
+
+    ' A bar chart of brace forces, a bar group per brace.
+    Private Function BarChart(ByVal title As String, ByVal xTitle As String, ByVal braces As Integer, ByVal last As Func(Of Single)) As Action(Of Form)
+        Return Plot(MSChart20Lib.VtChChartType.VtChChartType2dBar, title, xTitle, "Axial Force (kips)", braces, CStr(braces), last)
     End Function
 
     <Fact>
@@ -154,24 +165,6 @@ Public Class ResultWindowTests
                                        Assert.Equal(CStr(sngTotReactions(2, 1, 2)), w.ReactionGrid.get_TextMatrix(2, 4))
                                    End Sub))
     End Sub
-    ' Checks the bar chart of a brace plot: title, axis titles and the value of the last run for
-    ' the last brace.
-    Private Function BarChart(ByVal title As String, ByVal xTitle As String, ByVal braces As Integer, ByVal last As Func(Of Single)) As Action(Of Form)
-        Return Look(Of frmGraph1)(Sub(graph)
-                                      With graph.MSChart1
-                                          Assert.Equal(MSChart20Lib.VtChChartType.VtChChartType2dBar, .chartType)
-                                          Assert.Equal(title, .Title.Text)
-                                          Assert.Equal(xTitle, .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).AxisTitle.Text)
-                                          Assert.Equal("Axial Force (kips)", .Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY).AxisTitle.Text)
-                                          Assert.Equal(braces, CInt(.RowCount))
-                                          .Column = CShort(intOutNofRuns)
-                                          .Row = CShort(braces)
-                                          Assert.Equal(CStr(braces), .RowLabel)
-                                          Assert.Equal(last(), CDbl(.Data), 4)
-                                      End With
-                                  End Sub)
-    End Function
-
     <Fact>
     Public Sub InternalBraceForcesOfAChosenMember()
         AnalysisTests.Analyse("TwoGirdersCurved", False)
@@ -254,5 +247,38 @@ Public Class ResultWindowTests
                                               Assert.False(held.SetEquals(buckled))
                                           End Sub))
         Next
+    End Sub
+
+    ' The extremes are those of the tables, with their locations; run m has columns 3m - 2 and 3m - 1.
+    <Fact>
+    Public Sub SummaryOfALinearAnalysisWithEveryBrace()
+        AnalysisTests.Analyse("TwoGirdersCurved", buckle:=False)
+        Open(AddressOf Main.mnuAnlySummary_Click,
+             Look(Of frmAnlySummary)(Sub(w)
+                                         Dim sections As IEnumerable(Of Integer) = Enumerable.Range(1, intCsec)
+                                         Dim lowest As Integer = sections.OrderBy(Function(j) sngTotDeflect(2, j)).First()
+                                         Assert.Equal("Total Downward Deflection (in)", w.SummaryGrid.get_TextMatrix(5, 0))
+                                         Assert.Equal(CStr(sngTotDeflect(2, lowest)), w.SummaryGrid.get_TextMatrix(5, 4))
+                                         Assert.Equal(CStr((lowest - 1) * 2), w.SummaryGrid.get_TextMatrix(5, 5))
+                                         Assert.Equal(25 + 27, CInt(w.SummaryGrid.Rows))
+                                         Assert.Equal("Incremental Negative Internal Brace Axial Force (kips)", w.SummaryGrid.get_TextMatrix(36, 0))
+                                         Dim forces As IEnumerable(Of Single) = From b In Enumerable.Range(1, intOutNofIntBrc), k In Enumerable.Range(1, 4) Select sngIncIntBrcF(1, b, k)
+                                         Assert.Equal(CStr(forces.Min()), w.SummaryGrid.get_TextMatrix(36, 1))
+                                     End Sub))
+    End Sub
+
+    ' After buckling only the totals and the eigenvalues are shown, rows closed up over the
+    ' missing external brace group.
+    <Fact>
+    Public Sub SummaryAfterBucklingOfOneGirder()
+        AnalysisTests.Analyse("OneGirderStraight", buckle:=True)
+        Open(AddressOf Main.mnuAnlySummary_Click,
+             Look(Of frmAnlySummary)(Sub(w)
+                                         Assert.Equal("Maximum Quantities Prior to Buckling", w.lblTitle1.Text)
+                                         Assert.Equal(15 + 10 + intNofEigvecs + 1, CInt(w.SummaryGrid.Rows))
+                                         Assert.Equal("Positive Internal Brace Axial Force (kips)", w.SummaryGrid.get_TextMatrix(21, 0))
+                                         Assert.Equal("Second Eigenvalue", w.SummaryGrid.get_TextMatrix(27, 0))
+                                         Assert.Equal(CStr(sngEigenVecs(2, 2)), w.SummaryGrid.get_TextMatrix(27, 4))
+                                     End Sub))
     End Sub
 End Class
