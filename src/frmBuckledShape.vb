@@ -112,7 +112,7 @@ Friend Class frmBuckledShape
         Dim scrnwidth As Single
         Dim scrnheight As Single
         Dim modNAnalysis As Short
-        Dim EigNumber As Short
+        Dim EigNumber As Single
         Dim LocNumber As Short
         Dim mybrush As New SolidBrush(Color.Black)
         Dim myfont As New Font("Arial", 8)
@@ -120,7 +120,7 @@ Friend Class frmBuckledShape
         scrnwidth = frmBuckledShape.DefInstance.ClientRectangle.Width
         scrnheight = frmBuckledShape.DefInstance.ClientRectangle.Height
         modNAnalysis = CType(lstAnalysis.Text, Short)
-        EigNumber = CType(lstEigenvalue.Text, Short)
+        EigNumber = CType(lstEigenvalue.Text, Single)
         LocNumber = CType(lstLocation.Text, Short)
         'plot buckled shape
         If intNgird = 1 Then

@@ -249,6 +249,22 @@ Public Class ResultWindowTests
         Next
     End Sub
 
+    ' A light second stage (0.0005 k/ft on the wet deck alone) buckles at an eigenvalue past a Short's range.
+    <Fact>
+    Public Sub BuckledShapeOfAnEigenvalueAbove32767()
+        AnalysisTests.Analyse("OneGirderStraight", True, Sub()
+                                                              sngPourLoad(2, 1) = 0
+                                                              sngPourLoad(2, 2) = 0.0005
+                                                          End Sub)
+        Open(AddressOf Main.mnuBuckledShape_Click,
+             Look(Of frmBuckledShape)(Sub(w)
+                                          w.lstAnalysis.SelectedIndex = 1
+                                          Assert.True(CSng(w.lstEigenvalue.Text) > 32767, w.lstEigenvalue.Text)
+                                          Assert.Equal("First Mode Buckled Shape for Analysis 2 at 0 Feet", w.lblBuckle.Text)
+                                          Assert.True(RedPixels(w).Count > 100)
+                                      End Sub))
+    End Sub
+
     ' The extremes are those of the tables, with their locations; run m has columns 3m - 2 and 3m - 1.
     <Fact>
     Public Sub SummaryOfALinearAnalysisWithEveryBrace()
