@@ -135,7 +135,7 @@ Partial Friend Class frmBracing
         Next
 
         For a = 1 To intIbrcFrm
-            If Not IsNumeric(Me.IntBrcGrid.get_TextMatrix(a, 2)) Then
+            If Not IsNumeric(Me.IntBrcGrid.get_TextMatrix(a, 2)) OrElse Math.Abs(CDbl(Me.IntBrcGrid.get_TextMatrix(a, 2))) > 32767 Then
                 strMessage = "Please enter a real number for the type of Internal Brace " & CStr(a)
                 MsgBox(strMessage, 16, "Invalid Input")
                 Exit Sub
@@ -160,7 +160,7 @@ Partial Friend Class frmBracing
         Next
 
         For a = 1 To intEbrcFrm
-            If Not IsNumeric(Me.ExtBrcGrid.get_TextMatrix(a, 2)) Then
+            If Not IsNumeric(Me.ExtBrcGrid.get_TextMatrix(a, 2)) OrElse Math.Abs(CDbl(Me.ExtBrcGrid.get_TextMatrix(a, 2))) > 32767 Then
                 strMessage = "Please enter a real number for the type of External Brace " & CStr(a)
                 MsgBox(strMessage, 16, "Invalid Input")
                 Exit Sub
@@ -193,7 +193,7 @@ Partial Friend Class frmBracing
         Next
 
         For a = 1 To intTbrcFrm
-            If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 3)) Then
+            If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 3)) OrElse Math.Abs(CDbl(Me.TplBrcGrid.get_TextMatrix(a, 3))) > 32767 Then
                 strMessage = "Please enter a real number for the type of Top Lateral Brace " & CStr(a)
                 MsgBox(strMessage, 16, "Invalid Input")
                 Exit Sub
@@ -292,9 +292,8 @@ Partial Friend Class frmBracing
             ReDim sngAreaIntBrc(intNofIntBrc)
             For a = 1 To intNofIntBrc
                 dblLocIntBrc(a) = CDbl(Me.IntBrcGrid.get_TextMatrix(a, 1))
-                ' IsNumeric accepts fractions and large values, so CShort rounds half to even here
-                ' ("1.5" and "2.5" both become 2). Values outside -32768 to 32767 throw an
-                ' overflow.
+                ' IsNumeric accepts fractions, so CShort rounds half to even here ("1.5" and "2.5"
+                ' both become 2). Types beyond 32767 either way were refused by the checks above.
                 intTypeIntBrc(a) = CShort(Me.IntBrcGrid.get_TextMatrix(a, 2))
                 sngAreaIntBrc(a) = CSng(Me.IntBrcGrid.get_TextMatrix(a, 3))
             Next
@@ -381,11 +380,16 @@ Partial Friend Class frmBracing
         If txtTypeIntBrc.Text = vbNullString Then
             Exit Sub
         End If
+        ' Text that is not a number, or too large for a type, is refused with a message and the
+        ' grid is left unchanged.
+        If Not IsNumeric(txtTypeIntBrc.Text) OrElse Math.Abs(CDbl(txtTypeIntBrc.Text)) > 32767 Then
+            MsgBox("Please enter a whole number for the type of the Internal Braces", 16, "Invalid Input")
+            Exit Sub
+        End If
 
         For a As Short = 1 To intIbrcFrm
-            ' The box text is converted once per row. Non-numeric text throws before the first row
-            ' changes, and the CStr(CShort(...)) round trip normalises entries, so "2.0" is
-            ' written as "2".
+            ' The box text is converted once per row. The CStr(CShort(...)) round trip normalises
+            ' entries, so "2.0" is written as "2".
             Me.IntBrcGrid.set_TextMatrix(a, 2, CStr(CShort(txtTypeIntBrc.Text)))
         Next
         ' Hides the overlay box that EnterCell filled with the old cell text, so it no longer
@@ -397,6 +401,10 @@ Partial Friend Class frmBracing
 
     Private Sub cmdTypeExtBrc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTypeExtBrc.Click
         If txtTypeExtBrc.Text = vbNullString Then
+            Exit Sub
+        End If
+        If Not IsNumeric(txtTypeExtBrc.Text) OrElse Math.Abs(CDbl(txtTypeExtBrc.Text)) > 32767 Then
+            MsgBox("Please enter a whole number for the type of the External Braces", 16, "Invalid Input")
             Exit Sub
         End If
 
@@ -472,10 +480,13 @@ Partial Friend Class frmBracing
         If txtWidthWebStf.Text = vbNullString Then
             Exit Sub
         End If
+        If Not IsNumeric(txtWidthWebStf.Text) Then
+            MsgBox("Please enter a real number for the width of the Web Stiffeners", 16, "Invalid Input")
+            Exit Sub
+        End If
 
         For a As Short = 1 To intWbstFrm
             ' CStr(CSng(...)) normalises the width before writing, so "5.50" is stored as "5.5".
-            ' Non-numeric text throws an exception.
             Me.WebStfGrid.set_TextMatrix(a, 2, CStr(CSng(txtWidthWebStf.Text)))
         Next
         txtText4.Visible = False
@@ -484,6 +495,10 @@ Partial Friend Class frmBracing
 	
 	Private Sub cmdThWebStf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdThWebStf.Click
         If txtThWebStf.Text = vbNullString Then
+            Exit Sub
+        End If
+        If Not IsNumeric(txtThWebStf.Text) Then
+            MsgBox("Please enter a real number for the thickness of the Web Stiffeners", 16, "Invalid Input")
             Exit Sub
         End If
 

@@ -97,11 +97,12 @@ Partial Friend Class frmBracing
 		'attribute numbers removes brace
 
 		Dim intJjf As Short
+		Dim intRem As Short
 
 		If txtRemIntBrc.Text = vbNullString Then Exit Sub
-		' Only numbers from 1 to the current brace count are accepted. Anything else just clears
-		' the entry box.
-		If CShort(txtRemIntBrc.Text) <= intIbrcFrm And CShort(txtRemIntBrc.Text) > 0 Then
+		' Only whole numbers from 1 to the current brace count are accepted. Anything else, text or a
+		' number too large for a Short included, just clears the entry box.
+		If Short.TryParse(txtRemIntBrc.Text, intRem) AndAlso intRem <= intIbrcFrm And intRem > 0 Then
 			txtText1.Visible = False
 			' FixedRows is dropped to 0 before RemoveItem so that even the last remaining data row
 			' can be removed. Row 0 is still the header row.
@@ -127,9 +128,10 @@ Partial Friend Class frmBracing
 		'attribute numbers removes brace
 
 		Dim intJjf As Short
+		Dim intRem As Short
 
 		If txtRemExtBrc.Text = vbNullString Then Exit Sub
-		If CShort(txtRemExtBrc.Text) <= intEbrcFrm And CShort(txtRemExtBrc.Text) > 0 Then
+		If Short.TryParse(txtRemExtBrc.Text, intRem) AndAlso intRem <= intEbrcFrm And intRem > 0 Then
 			txtText2.Visible = False
 			ExtBrcGrid.FixedRows = 0
 			ExtBrcGrid.RemoveItem(CShort(txtRemExtBrc.Text))
@@ -149,9 +151,10 @@ Partial Friend Class frmBracing
 		'attribute numbers removes brace
 
 		Dim intJjf As Short
+		Dim intRem As Short
 
 		If txtRemTplBrc.Text = vbNullString Then Exit Sub
-		If CShort(txtRemTplBrc.Text) <= intTbrcFrm And CShort(txtRemTplBrc.Text) > 0 Then
+		If Short.TryParse(txtRemTplBrc.Text, intRem) AndAlso intRem <= intTbrcFrm And intRem > 0 Then
 			txtText3.Visible = False
 			TplBrcGrid.FixedRows = 0
 			TplBrcGrid.RemoveItem(CShort(txtRemTplBrc.Text))
@@ -171,9 +174,10 @@ Partial Friend Class frmBracing
 		'attribute numbers removes web stiffener
 
 		Dim intJjf As Short
+		Dim intRem As Short
 
 		If txtRemWebStf.Text = vbNullString Then Exit Sub
-		If CShort(txtRemWebStf.Text) <= intWbstFrm And CShort(txtRemWebStf.Text) > 0 Then
+		If Short.TryParse(txtRemWebStf.Text, intRem) AndAlso intRem <= intWbstFrm And intRem > 0 Then
 			txtText4.Visible = False
 			WebStfGrid.FixedRows = 0
 			WebStfGrid.RemoveItem(CShort(txtRemWebStf.Text))

@@ -97,6 +97,7 @@ Partial Friend Class frmGeometry
 		' With no girder count chosen nothing is drawn.
 		If optOneGirder.Checked Then Call PlotCsection1(w, h)
 		If optTwoGirder.Checked Then Call PlotCsection2(w, h)
+		b.Dispose()
 
 	End Sub
 
@@ -458,6 +459,7 @@ Partial Friend Class frmGeometry
 			y = CShort(0.7! * h - myStrSize.Height / 2)
 			myCanvas.DrawString(myText, myf0, mySBrush, x, y)
 		End If
+		myCanvas.Dispose() : myPen.Dispose() : mySBrush.Dispose() : myHBrush.Dispose() : myf0.Dispose()
 
 	End Sub
 
@@ -578,6 +580,7 @@ Partial Friend Class frmGeometry
 			y = CShort(0.675! * h - myStrSize.Height / 2)
 			myCanvas.DrawString(myText, myf0, mySBrush, x, y)
 		End If
+		myCanvas.Dispose() : myPen.Dispose() : mySBrush.Dispose() : myHBrush.Dispose() : myf0.Dispose()
 
 	End Sub
 

@@ -37,6 +37,7 @@ Friend Class frmShowExtBrc
         e.Graphics.DrawLine(rdPen, 96, 88, 196, 208)
         e.Graphics.DrawLine(rdPen, 196, 208, 296, 88)
         e.Graphics.DrawLine(rdPen, 76, 208, 316, 208)
+        rdPen.Dispose()
     End Sub
 
     Private Sub frmShowExtBrc_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed

@@ -56,6 +56,7 @@ Friend Class frmShowIntBrc
 		' Both diagonals meet at x = 196, the midpoint of 96 to 296, and spread 80 px each side.
 		e.Graphics.DrawLine(Pen1, 116, 208, 196, 88)
 		e.Graphics.DrawLine(Pen1, 196, 88, 276, 208)
+		Pen1.Dispose()
 		
 	End Sub
 	

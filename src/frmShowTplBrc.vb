@@ -66,6 +66,7 @@ Friend Class frmShowTplBrc
 		' (115, 89) lies on the 600-radius arc; (219, 180) is the top of the 500-radius arc.
 		eventArgs.Graphics.DrawLine(Pen1, 115, 89, 219, 180)
 		eventArgs.Graphics.DrawLine(Pen1, 219, 180, 323, 89)
+		Pen1.Dispose()
 		
 	End Sub
 	

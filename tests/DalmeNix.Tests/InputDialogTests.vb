@@ -113,20 +113,26 @@ Public Class InputDialogTests
                 b.BracingTab3.SelectedIndex = 1
                 b.txtAddExtBrc.Text = "1" : b.cmdAddExtBrc.PerformClick()
                 Type(b.ExtBrcGrid, b.txtText2, 1, 1, "50")
+                b.txtRemExtBrc.Text = "99999" : b.cmdRemExtBrace.PerformClick()
                 b.cmdShowExtBrc.PerformClick()
                 b.BracingTab3.SelectedIndex = 2
                 b.txtEsTplBrcNum.Text = "2" : b.txtEsTplBrcL1.Text = "0" : b.txtEsTplBrcL2.Text = "100" : b.cmdEsTplBrc.PerformClick()
                 b.cmdAlter1.PerformClick()
+                Type(b.TplBrcGrid, b.txtText3, 1, 3, "99999")
                 b.txtAreaTplBrc.Text = "1.5" : b.cmdAreaTplBrc.PerformClick()
                 b.cmdShowTplBrc.PerformClick()
                 b.BracingTab3.SelectedIndex = 3
                 b.cmdMatchIntBrc.PerformClick()
-                b.txtWidthWebStf.Text = "6" : b.cmdWidthWebStf.PerformClick()
+                For Each width As String In {".", "6"}
+                    b.txtWidthWebStf.Text = width : b.cmdWidthWebStf.PerformClick()
+                Next
                 b.txtThWebStf.Text = "0.5" : b.cmdThWebStf.PerformClick()
                 For Each area As String In {"x", "3"}
                     b.cmdSaveData02.PerformClick()
                     Type(b.ExtBrcGrid, b.txtText2, 1, 3, area)
                 Next
+                b.cmdSaveData02.PerformClick()
+                Type(b.TplBrcGrid, b.txtText3, 1, 3, "1")
                 b.cmdSaveData02.PerformClick()
             End Sub)
         Dim cancel = Fill(Of frmBracing)(
@@ -135,10 +141,12 @@ Public Class InputDialogTests
                 Type(b.IntBrcGrid, b.txtText1, 1, 1, "5")
                 b.cmdCancel02.PerformClick()
             End Sub)
-        Using answer As New DialogAnswer(save, look, look, look, "OK", "OK", cancel)
+        Using answer As New DialogAnswer(save, look, look, look, "OK", "OK", "OK", "OK", cancel)
             Main.mnuBracing_Click(Nothing, Nothing)
             Main.mnuBracing_Click(Nothing, Nothing)
-            Assert.Equal({"Missing area entry for External Brace 1", "Please enter a real number for the area of External Brace 1"}, answer.Messages)
+            Assert.Equal({"Please enter a real number for the width of the Web Stiffeners",
+                          "Missing area entry for External Brace 1", "Please enter a real number for the area of External Brace 1",
+                          "Please enter a real number for the type of Top Lateral Brace 1"}, answer.Messages)
         End Using
         Assert.Equal({"Internal Brace Types", "External Brace Types", "Top Lateral Brace Types"}, pictures)
         Assert.Equal("2 75", shown)
