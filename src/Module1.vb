@@ -199,10 +199,15 @@ Module Module1
         sngIncRotation = Nothing
         sngTotRotation = Nothing
         sngIncShear = Nothing
+        sngTotShear = Nothing
         sngIncMoment = Nothing
+        sngTotMoment = Nothing
         sngIncTorque = Nothing
+        sngTotTorque = Nothing
         sngIncStress = Nothing
         sngTotStress = Nothing
+        sngIncReactions = Nothing
+        sngTotReactions = Nothing
         sngIncIntBrcF = Nothing
         sngTotIntBrcF = Nothing
         sngIncExtBrcF = Nothing
@@ -314,6 +319,9 @@ Module Module1
         Dim a, b As Short, c() As Integer
 
         FileOpen(1, strNameOfFile, OpenMode.Input)
+        ' A read that fails (no "end", a malformed value) closes file 1 before the error goes on to
+        ' the caller, so the next project can still be opened.
+        On Error GoTo ReadFailed
 
         Input(1, strTemp)
 
@@ -505,6 +513,12 @@ Module Module1
         ReDim c(0)
         c(0) = 1
         FileClose(c)
+        Exit Sub
+
+ReadFailed:
+        Dim errRead As Exception = Err.GetException()
+        FileClose(1)
+        Throw errRead
 
     End Sub
 

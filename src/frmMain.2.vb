@@ -189,6 +189,7 @@ Partial Friend Class frmMain
         Dim myPen As New Pen(Color.Black, 1)
         myPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
         e.Graphics.DrawLine(myPen, 0, yL / 2, xL, yL / 2)
+        myPen.Dispose()
 
         'Draw the Bridge
         If intNgird = 1 Then

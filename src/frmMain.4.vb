@@ -30,6 +30,8 @@ Partial Friend Class frmMain
 		'-----Top flange
 		'MODEL:Straight
 		If dblLgbr <= 0 Then
+			p.Dispose()
+			drw.Dispose()
 			Exit Sub
 		End If
 		
@@ -136,6 +138,8 @@ Partial Friend Class frmMain
 								nt = Spnwidth
 								drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
 							Else
+								p.Dispose()
+								drw.Dispose()
 								Exit Sub
 							End If
 						End If
@@ -253,7 +257,7 @@ Partial Friend Class frmMain
 					
 					If dblLocIntBrc(i) <= (dblLgbr) Then
 						LEx = (0.05 * w + (0.9 * w * dblLocIntBrc(i) / dblLgbr))
-						Me.CreateGraphics.DrawLine(p, LEx, dblDlang, LEx, dblAang)
+						drw.DrawLine(p, LEx, dblDlang, LEx, dblAang)
 					End If
 				Next i
 				
@@ -276,6 +280,8 @@ Partial Friend Class frmMain
 				p.Width = 1
 			End If
 		End If
+		p.Dispose()
+		drw.Dispose()
 	End Sub
 	
 	''' <summary>
@@ -303,6 +309,8 @@ Partial Friend Class frmMain
 		'-----Top flange
 		'MODEL:Straight
 		If dblLgbr <= 0 Then
+			p.Dispose()
+			drw.Dispose()
 			Exit Sub
 		End If
 		'REAL MODEL
@@ -455,6 +463,8 @@ Partial Friend Class frmMain
 								nt = Spnwidth
 								drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
 							Else
+								p.Dispose()
+								drw.Dispose()
 								Exit Sub
 							End If
 						End If
@@ -663,6 +673,8 @@ Partial Friend Class frmMain
 				p.Color = Color.Black
 			End If
 		End If
+		p.Dispose()
+		drw.Dispose()
 	End Sub
 	
 	Public Sub mnuAnlySummary_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAnlySummary.Click

@@ -207,6 +207,9 @@ Partial Friend Class frmMain
 			Next 
 		End If
 		
+		aFont.Dispose()
+		aBrush.Dispose()
+		currentGraphics.Dispose()
 	End Sub
 	Private Sub PlotDeck(ByRef w As Single, ByRef h As Single)
 		
@@ -277,5 +280,8 @@ Partial Friend Class frmMain
 				currentGraphics.DrawString(textDeck, aFont, Brushes.Black, x_StringDeck, y_StringDeck)
 			Next 
 		End If
+		aFont.Dispose()
+		aBrush.Dispose()
+		currentGraphics.Dispose()
 	End Sub
 End Class

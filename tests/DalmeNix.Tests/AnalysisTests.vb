@@ -104,5 +104,11 @@ Public Class AnalysisInputTests
             Assert.Equal({"Please enter Project Name"}, answer.Messages)
         End Using
         Assert.False(Main.mnuResults.Enabled)
+
+        Using answer As New DialogAnswer(AnalysisTests.ModesStep("2", "OK"), "OK")
+            Main.mnuBucklingAnalysis_Click(Nothing, Nothing)
+            Assert.Equal({"Please enter Project Name"}, answer.Messages)
+        End Using
+        Assert.False(Main.mnuResults.Enabled)
     End Sub
 End Class

@@ -75,6 +75,24 @@ Public Class FileMenuTests
     End Sub
 
     <Fact>
+    Public Sub OpenProjectOfAFileWithoutEndFailsAndTheNextOpens()
+        Dim file As String = Path.Combine(Folder, "whole.inp")
+        Dim cut As String = Path.Combine(Folder, "cut.inp")
+        FillProject(1, 0)
+        WriteInputFile(file)
+        System.IO.File.WriteAllLines(cut, System.IO.File.ReadAllLines(file).TakeWhile(Function(line) line <> "end"))
+        Dim main As frmMain = frmMain.DefInstance
+        Using answer As New DialogAnswer("Open") With {.FileName = cut}
+            Assert.Throws(Of EndOfStreamException)(Sub() main.mnuOpenProject_Click(Nothing, Nothing))
+        End Using
+        Using answer As New DialogAnswer("Open") With {.FileName = file}
+            main.mnuOpenProject_Click(Nothing, Nothing)
+        End Using
+        Assert.Equal(file, strInputFile)
+        Assert.Equal(200.5, dblLgbr)
+    End Sub
+
+    <Fact>
     Public Sub WriteThenReadGivesTheSameProject()
         Dim file As String = Path.Combine(Folder, "roundtrip.inp")
         FillProject(2, 700.5!)
