@@ -77,7 +77,7 @@ Friend Class frmAnlySummary
 		End Set
 	End Property
 	Private Sub frmAnlySummary_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		If intOutNofRuns <= 0 Or intCsec <= 1 Then DefInstance.Close()
+		If intOutNofRuns <= 0 Or intCsec <= 1 Then DefInstance.Close() : Exit Sub
 		Deflection()
 		Rotation()
 		CsecForces()

@@ -128,7 +128,8 @@ Friend Class frmBuckledShape
         ElseIf intNgird = 2 Then
             PlotBuckledShape2(scrnwidth, scrnheight)
         End If
-
+        mybrush.Dispose()
+        myfont.Dispose()
     End Sub
     Private Sub frmBuckledShape_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
     End Sub
@@ -151,6 +152,7 @@ Friend Class frmBuckledShape
         frmBuckledShape.DefInstance.Refresh()
     End Sub
     Private Sub lstEigenvalue_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstEigenvalue.SelectedIndexChanged
+        If lstEigenvalue.SelectedIndex > 4 Then MsgBox("Mode " & lstEigenvalue.SelectedIndex + 1 & " buckling is not supported")
         frmBuckledShape.DefInstance.Refresh()
 
     End Sub
@@ -186,8 +188,8 @@ Friend Class frmBuckledShape
         CurrentEigen = lstEigenvalue.SelectedIndex + 1
         CurrentLocation = lstLocation.SelectedIndex + 1
 
-        ' Only modes 1 to 5 have a title. Any higher mode shows a message and draws nothing, and
-        ' this happens again on every paint.
+        ' Only modes 1 to 5 have a title. Any higher mode draws nothing; the list's handler tells
+        ' the user so once, when the mode is chosen.
         If (CurrentEigen = 1) Then
             lblBuckle.Text = "First Mode Buckled Shape for Analysis " & CurrentAnalysis & " at " & 2 * (CurrentLocation - 1) & " Feet"
         ElseIf (CurrentEigen = 2) Then
@@ -199,7 +201,6 @@ Friend Class frmBuckledShape
         ElseIf (CurrentEigen = 5) Then
             lblBuckle.Text = "Fifth Mode Buckled Shape for Analysis " & CurrentAnalysis & " at " & 2 * (CurrentLocation - 1) & " Feet"
         Else
-            MsgBox("Mode " & CurrentEigen & " buckling is not supported")
             GoTo ExitPlotBuckleShape1
         End If
 
@@ -320,6 +321,8 @@ Friend Class frmBuckledShape
         Gfx.DrawCurve(MyLine, DrawCoord)
 
 ExitPlotBuckleShape1:
+        MyLine.Dispose()
+        Gfx.Dispose()
     End Sub
     ''' <summary>
     ''' Draws two girders placed plus or minus sngOffset from the centre, and the buckled shape of
@@ -358,7 +361,6 @@ ExitPlotBuckleShape1:
         ElseIf (CurrentEigen = 5) Then
             lblBuckle.Text = "Fifth Mode Buckled Shape for Analysis " & CurrentAnalysis & " at " & 2 * (CurrentLocation - 1) & " Feet"
         Else
-            MsgBox("Mode " & CurrentEigen & " buckling is not supported")
             GoTo ExitPlotBuckleShape2
         End If
 
@@ -538,5 +540,7 @@ ExitPlotBuckleShape1:
         Gfx.DrawCurve(MyLine, DrawCoord)
 
 ExitPlotBuckleShape2:
+        MyLine.Dispose()
+        Gfx.Dispose()
     End Sub
 End Class

@@ -28,10 +28,10 @@ Public Class frmReactions
 	End Property
 
 	Private Sub frmReactions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		' Close does not leave this handler, so ReadReactions and the option setup below still
-		' run.
+		' With no runs or fewer than two supports there is nothing to show, so the form closes.
 		If intOutNofRuns <= 0 Or intNofSupport <= 1 Then
 			frmReactions.DefInstance.Close()
+			Exit Sub
 		End If
 		Call ReadReactions()
 		' The designer leaves both options unchecked, so this raises CheckedChanged and fills the

@@ -241,6 +241,7 @@ Partial Friend Class frmTopLateral
         ' closed. "Or" evaluates both tests.
         If intOutNofRuns <= 0 Or intCsec <= 1 Then
             frmTopLateral.DefInstance.Close()
+            Exit Sub
         End If
         ' Load runs before the form is shown, so this call happens before any tabulate or plot
         ' button can be clicked.

@@ -24,13 +24,13 @@ Public Class AnalysisTests
     ''' <summary>
     ''' Analyses a sample project as the Analysis menu does, but runs the dalmenix.exe stand-in
     ''' inside the test host (under which no dialog can show after a child process), for the
-    ''' Results windows' tests; edit, where given, changes the opened project first.
+    ''' Results windows' tests; edit, where given, changes the opened project and its modes first.
     ''' </summary>
     Friend Shared Sub Analyse(ByVal name As String, ByVal buckle As Boolean, Optional ByVal edit As Action = Nothing)
         OpenProject(name)
-        If edit IsNot Nothing Then edit()
         blnBuckle = buckle
         intNofEigvecs = 2
+        If edit IsNot Nothing Then edit()
         CheckEntry()
         PrepareInput()
         Dim solver As Reflection.Assembly = Reflection.Assembly.LoadFrom(AppDomain.CurrentDomain.BaseDirectory & "dalmenix.exe")

@@ -265,6 +265,31 @@ Public Class ResultWindowTests
                                       End Sub))
     End Sub
 
+    ' A mode past the fifth has no plot; choosing it tells so once, and a repaint tells no more. Each
+    ' message stops the plots till it is shut, lest the repaint its shutting brings show one more.
+    <Fact>
+    Public Sub BuckledShapeOfASixthModeTellsOnce()
+        For Each project As String In {"OneGirderStraight", "TwoGirdersCurved"}
+            AnalysisTests.Analyse(project, True, Sub() intNofEigvecs = 6)
+            Dim girders As Integer = intNgird
+            Dim shut As Action(Of Form) = Sub(box)
+                                              intNgird = 0
+                                              box.Close()
+                                          End Sub
+            Dim showSixth As Action(Of Form) = Look(Of frmBuckledShape)(Sub(w)
+                                                                            w.lstEigenvalue.SelectedIndex = 5
+                                                                            intNgird = girders
+                                                                            w.Refresh()
+                                                                            Assert.Empty(RedPixels(w))
+                                                                        End Sub)
+            Using answer As New DialogAnswer(showSixth, shut, shut, shut, shut, shut, shut)
+                Main.mnuBuckledShape_Click(Nothing, Nothing)
+                Assert.Equal({"Mode 6 buckling is not supported"}, answer.Messages)
+            End Using
+            If Failure IsNot Nothing Then Throw Failure
+        Next
+    End Sub
+
     ' The extremes are those of the tables, with their locations; run m has columns 3m - 2 and 3m - 1.
     <Fact>
     Public Sub SummaryOfALinearAnalysisWithEveryBrace()
