@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmBracing
 	Inherits System.Windows.Forms.Form
 	

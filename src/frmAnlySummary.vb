@@ -1,4 +1,3 @@
-Imports VB = Microsoft.VisualBasic
 Friend Class frmAnlySummary
 	'This form displays the maximum computed values of deflections,
 	'rotations, cross-sectional forces, stresses, bracing forces, and

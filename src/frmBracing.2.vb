@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports AxMSFlexGridLib
 Partial Friend Class frmBracing
 	Inherits System.Windows.Forms.Form
         ''' <summary>

@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports Microsoft.Office.Interop.Excel
 Partial Friend Class frmBracing
 	Inherits System.Windows.Forms.Form
 	

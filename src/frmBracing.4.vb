@@ -1,6 +1,4 @@
-Imports System.Math
 Imports Microsoft.VisualBasic.Compatibility
-Imports DalmeNix.Module1
 Partial Friend Class frmBracing
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "

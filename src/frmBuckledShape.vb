@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Draws the undeformed cross-section and overlays the selected buckled mode. Single- and
 ''' two-girder layouts share one node numbering, 33 nodes per girder.

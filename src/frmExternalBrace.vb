@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Friend Class frmExternalBrace
 	Inherits System.Windows.Forms.Form
 	Private Sub frmExternalBrace_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load

@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-Imports System.Windows.Forms.DialogResult
 Friend Class frmGraph1
     Inherits System.Windows.Forms.Form
 

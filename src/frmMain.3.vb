@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Imports Microsoft.Office.Interop
 Partial Friend Class frmMain
     Inherits System.Windows.Forms.Form

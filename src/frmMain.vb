@@ -5,15 +5,6 @@ Option Explicit On
 
 #End Region ' Option Statements
 
-#Region " Imports Statements "
-
-Imports System.String
-Imports System.Diagnostics
-Imports System.ComponentModel
-Imports System.Xml.Xsl
-
-#End Region ' Imports Statements
-
 Partial Friend Class frmMain
     Inherits System.Windows.Forms.Form
 

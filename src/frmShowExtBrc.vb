@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Windows.Forms
-Imports System.Drawing
 
 Friend Class frmShowExtBrc
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System.Drawing.Drawing2D
 Friend Class frmShowIntBrc
 	Inherits System.Windows.Forms.Form
 	

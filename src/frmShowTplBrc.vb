@@ -1,8 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System.Drawing.Drawing2D
-Imports System.Math
 Friend Class frmShowTplBrc
 	Inherits System.Windows.Forms.Form
 	

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
 Friend Class frmSupport
 	Inherits System.Windows.Forms.Form
