@@ -316,7 +316,7 @@ Module Module1
     Sub ReadInputFile(ByRef strNameOfFile As String)
 
         Dim intTemp As Short, strTemp As String
-        Dim a, b As Short, c() As Integer
+        Dim a, b As Short
 
         FileOpen(1, strNameOfFile, OpenMode.Input)
         ' A read that fails (no "end", a malformed value) closes file 1 before the error goes on to
@@ -509,10 +509,7 @@ Module Module1
             Input(1, strTemp)
 
         End While
-        ' FileClose takes an array of file numbers; this closes file 1 only.
-        ReDim c(0)
-        c(0) = 1
-        FileClose(c)
+        FileClose(1)
         Exit Sub
 
 ReadFailed:
@@ -529,7 +526,7 @@ ReadFailed:
     ''' </summary>
     Sub WriteInputFile(ByRef strNameOfFile As String)
 
-        Dim a, b As Short, c() As Integer
+        Dim a, b As Short
         FileOpen(2, strNameOfFile, OpenMode.Output)
         PrintLine(2, "prname")
         ' Quoted as in PrepareInput, so that Input reads back a name with a comma whole.
@@ -645,9 +642,7 @@ ReadFailed:
 
         PrintLine(2, "end")
 
-        ReDim c(0)
-        c(0) = 2
-        FileClose(c)
+        FileClose(2)
 
     End Sub
 
@@ -657,7 +652,7 @@ ReadFailed:
     ''' </summary>
     Sub CheckEntry()
 
-        Dim sngTempLen As Double
+        Dim dblTempLen As Double
         Dim intAtmp, intBtmp As Short
         Dim strTemp As String
 
@@ -730,11 +725,11 @@ ReadFailed:
         End If
 
         If sngTopl < sngBotfl Then
-            ' Style 20 is Yes/No with the critical icon. Yes accepts a top narrower than the
-            ' bottom flange and continues; No stops the check.
-            Dim strTempVal As String = MsgBox("Should the Top Width be less than the Bottom Flange Width?", 20, "Invalid Input")
-            If CDbl(strTempVal) = vbYes Then
-            ElseIf CDbl(strTempVal) = vbNo Then
+            ' Yes accepts a top narrower than the bottom flange and continues; No stops the
+            ' check.
+            Dim response As MsgBoxResult = MsgBox("Should the Top Width be less than the Bottom Flange Width?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Invalid Input")
+            If response = vbYes Then
+            ElseIf response = vbNo Then
                 MsgBox("Increase Top Width")
                 blnCorrectInput = False
                 Exit Sub
@@ -839,13 +834,13 @@ ReadFailed:
         Next
 
 
-        sngTempLen = 0.0#
+        dblTempLen = 0.0#
         For intAtmp = 1 To intNofWebThk
-            sngTempLen += dblLenWebThk(intAtmp)
+            dblTempLen += dblLenWebThk(intAtmp)
         Next
         ' The lengths must add up to the bridge length within 0.1 ft either way. The same
         ' tolerance is used for every length sum and location check below.
-        If (sngTempLen < (dblLgbr - 0.1)) Or (sngTempLen > (dblLgbr + 0.1)) Then
+        If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Web lengths is not equal to the Bridge Length"
             MsgBox(strTemp, 16, "Invalid Input")
             blnCorrectInput = False
@@ -853,22 +848,22 @@ ReadFailed:
         End If
 
 
-        sngTempLen = 0.0#
+        dblTempLen = 0.0#
         For intAtmp = 1 To intNofBtfThk
-            sngTempLen += dblLenBtfThk(intAtmp)
+            dblTempLen += dblLenBtfThk(intAtmp)
         Next
-        If (sngTempLen < (dblLgbr - 0.1)) Or (sngTempLen > (dblLgbr + 0.1)) Then
+        If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Bottom Flange lengths is not equal to the Bridge Length"
             MsgBox(strTemp, 16, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
-        sngTempLen = 0.0#
+        dblTempLen = 0.0#
         For intAtmp = 1 To intNofTpfThk
-            sngTempLen += dblLenTpfThk(intAtmp)
+            dblTempLen += dblLenTpfThk(intAtmp)
         Next
-        If (sngTempLen < (dblLgbr - 0.1)) Or (sngTempLen > (dblLgbr + 0.1)) Then
+        If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Top Flange lengths is not equal to the Bridge Length"
             MsgBox(strTemp, 16, "Invalid Input")
             blnCorrectInput = False
@@ -1058,11 +1053,11 @@ ReadFailed:
             End If
         Next
 
-        sngTempLen = 0.0#
+        dblTempLen = 0.0#
         For intAtmp = 1 To intNofStdSpc
-            sngTempLen += dblLenStdSpc(intAtmp)
+            dblTempLen += dblLenStdSpc(intAtmp)
         Next
-        If (sngTempLen < (dblLgbr - 0.1)) Or (sngTempLen > (dblLgbr + 0.1)) Then
+        If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the lengths of Stud Properties is not equal to the Bridge Length"
             MsgBox(strTemp, 16, "Invalid Input")
             blnCorrectInput = False
@@ -1105,11 +1100,11 @@ ReadFailed:
             End If
         Next
 
-        sngTempLen = 0.0#
+        dblTempLen = 0.0#
         For intAtmp = 1 To intNofDeck
-            sngTempLen += dblLenofPour(intAtmp)
+            dblTempLen += dblLenofPour(intAtmp)
         Next
-        If (sngTempLen < (dblLgbr - 0.1)) Or (sngTempLen > (dblLgbr + 0.1)) Then
+        If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Deck Lengths is not equal to the Bridge Length"
             MsgBox(strTemp, 16, "Invalid Input")
             blnCorrectInput = False
@@ -1289,7 +1284,6 @@ ReadFailed:
         Dim sngtmpStf(,) As Single
         Dim strNewPath As String
         Dim intCtmp As Short
-        Dim c() As Integer
 
         ' The analysis length is the bridge length cut to an even whole foot, in inches. Example:
         ' 101.5 ft gives Int 101, which is odd, so 100 ft and 1200 in. The Short result holds at
@@ -1601,9 +1595,7 @@ ReadFailed:
 
         PrintLine(3, "end")
 
-        ReDim c(0)
-        c(0) = 3
-        FileClose(c)
+        FileClose(3)
 
     End Sub
 

@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class frmMain
 	Inherits System.Windows.Forms.Form
 
@@ -21,7 +19,7 @@ Partial Friend Class frmMain
 		Dim R, R2 As Single
 		Dim scl As Single
 		Dim i As Single
-		Dim Spnwidth, nt As Single
+		Dim Spnwidth As Single
 		Dim drw As System.Drawing.Graphics
 		drw = Me.CreateGraphics
 		
@@ -72,16 +70,14 @@ Partial Friend Class frmMain
 				
 				'External arc
 				Spnwidth = 2 * R
-				nt = Spnwidth
-				drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+				drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 				
 				'Internal arc
 				LEx = X0 - R2
 				' Same centre as the outer arc, since R - R2 = sngTopl*scl.
 				LEy = (LEy + sngTopl * scl)
 				Spnwidth = 2 * R2
-				nt = Spnwidth
-				drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+				drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 			Else
 				If (R - R2 * Math.Cos(0.5 * Deltalng)) > (0.4 * h) Then
 					' Solves R - R2*cos(Delta/2) = 0.4h, with R = R2 + sngTopl*scl and scl =
@@ -100,15 +96,13 @@ Partial Friend Class frmMain
 						
 						'External arc
 						Spnwidth = 2 * R
-						nt = Spnwidth
-						drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+						drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 						
 						'Internal arc
 						LEx = X0 - R2
 						LEy = (LEy + sngTopl * scl)
 						Spnwidth = 2 * R2
-						nt = Spnwidth
-						drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+						drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 					Else
 						If R < (0.4 * h) Then
 							' sin(x - Pi/2) = -cos(x), so this gives R*(1 - cos(Delta/2)) = 0.4h:
@@ -128,15 +122,13 @@ Partial Friend Class frmMain
 								
 								'External arc
 								Spnwidth = 2 * R
-								nt = Spnwidth
-								drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+								drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 								
 								'Internal arc
 								LEx = X0 - R2
 								LEy = (LEy + sngTopl * scl)
 								Spnwidth = 2 * R2
-								nt = Spnwidth
-								drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+								drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 							Else
 								p.Dispose()
 								drw.Dispose()
@@ -299,7 +291,7 @@ Partial Friend Class frmMain
 		Dim R, R2, R3, R4 As Single
 		Dim scl As Single
 		Dim i As Single
-		Dim Spnwidth, nt As Single
+		Dim Spnwidth As Single
 		Dim REquotaTN1, REquotaTP1 As Single
 		Dim drw As System.Drawing.Graphics
 		drw = Me.CreateGraphics
@@ -348,15 +340,13 @@ Partial Friend Class frmMain
 				
 				'External arc
 				Spnwidth = 2 * R
-				nt = Spnwidth
-				drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+				drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 				
 				'Internal arc
 				LEx = X0 - R3
 				LEyi = (LEy + sngTopl * scl)
 				Spnwidth = 2 * R3
-				nt = Spnwidth
-				drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+				drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 				
 				'Draw Bottom Flange
 				
@@ -364,15 +354,13 @@ Partial Friend Class frmMain
 				LEx = X0 - R2
 				LEyi = (LEy + 2 * sngOffset * scl)
 				Spnwidth = 2 * R2
-				nt = Spnwidth
-				drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+				drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 				
 				'Internal arc
 				LEx = X0 - R4
 				LEyi = (LEy + (2 * sngOffset + sngTopl) * scl)
 				Spnwidth = 2 * R4
-				nt = Spnwidth
-				drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+				drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 				
 			Else
 				If (R - R4 * Math.Cos(0.5 * Deltalng)) > (0.4 * h) Then
@@ -393,15 +381,13 @@ Partial Friend Class frmMain
 						
 						'External arc
 						Spnwidth = 2 * R
-						nt = Spnwidth
-						drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+						drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 						
 						'Internal arc
 						LEx = X0 - R3
 						LEyi = (LEy + sngTopl * scl)
 						Spnwidth = 2 * R3
-						nt = Spnwidth
-						drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+						drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 						
 						'Draw Bottom Flange
 						
@@ -409,15 +395,13 @@ Partial Friend Class frmMain
 						LEx = X0 - R2
 						LEyi = (LEy + 2 * sngOffset * scl)
 						Spnwidth = 2 * R2
-						nt = Spnwidth
-						drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+						drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 						
 						'Internal arc
 						LEx = X0 - R4
 						LEyi = (LEy + (2 * sngOffset + sngTopl) * scl)
 						Spnwidth = 2 * R4
-						nt = Spnwidth
-						drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+						drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 						
 					Else
 						If R < (0.4 * h) Then
@@ -437,15 +421,13 @@ Partial Friend Class frmMain
 								
 								'External arc
 								Spnwidth = 2 * R
-								nt = Spnwidth
-								drw.DrawArc(p, LEx, LEy, Spnwidth, nt, dblAang, dblDlang)
+								drw.DrawArc(p, LEx, LEy, Spnwidth, Spnwidth, dblAang, dblDlang)
 								
 								'Internal arc
 								LEx = X0 - R3
 								LEyi = (LEy + sngTopl * scl)
 								Spnwidth = 2 * R3
-								nt = Spnwidth
-								drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+								drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 								
 								'Draw Bottom Flange
 								
@@ -453,15 +435,13 @@ Partial Friend Class frmMain
 								LEx = X0 - R2
 								LEyi = (LEy + 2 * sngOffset * scl)
 								Spnwidth = 2 * R2
-								nt = Spnwidth
-								drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+								drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 								
 								'Internal arc
 								LEx = X0 - R4
 								LEyi = (LEy + (2 * sngOffset + sngTopl) * scl)
 								Spnwidth = 2 * R4
-								nt = Spnwidth
-								drw.DrawArc(p, LEx, LEyi, Spnwidth, nt, dblAang, dblDlang)
+								drw.DrawArc(p, LEx, LEyi, Spnwidth, Spnwidth, dblAang, dblDlang)
 							Else
 								p.Dispose()
 								drw.Dispose()

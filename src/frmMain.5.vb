@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmMain
 	Inherits System.Windows.Forms.Form
 	
@@ -222,14 +221,14 @@ Partial Friend Class frmMain
 		
 		'Deck Plot
 		If intNofDeck > 0 And dblLgbr > 0 Then
-			Dim WhammysticDeck(intNofDeck) As Double
+			Dim wdeck(intNofDeck) As Double
 			' Resizes the pour lengths to intNofDeck. Later entries are dropped and missing ones
 			' become zero, so indexes 1 to intNofDeck can always be read.
 			ReDim Preserve dblLenofPour(intNofDeck)
 			'wpage = pageplate * 0.9 * height / total pago length of whole girder
-			WhammysticDeck(0) = 0
+			wdeck(0) = 0
 			For i = 1 To intNofDeck
-				WhammysticDeck(i) = dblLenofPour(i) * 0.9 * w / dblLgbr
+				wdeck(i) = dblLenofPour(i) * 0.9 * w / dblLgbr
 			Next 
 			
 			'===============================================================
@@ -243,8 +242,8 @@ Partial Friend Class frmMain
 			tempX2 = 0.05 * w
 			BColor = 9
 			For i = 1 To intNofDeck
-				tempX1 = tempX1 + WhammysticDeck(i - 1)
-				tempX2 = tempX2 + WhammysticDeck(i)
+				tempX1 = tempX1 + wdeck(i - 1)
+				tempX2 = tempX2 + wdeck(i)
 				If tempX1 <= 0.96 * w And tempX2 <= 0.96 * w Then
 					If BColor = 9 Then
 						aBrush.Color = System.Drawing.Color.Blue
@@ -268,8 +267,8 @@ Partial Friend Class frmMain
 			tempX1 = 0.05 * w
 			tempX2 = 0.05 * w
 			For i = 1 To intNofDeck
-				tempX1 = tempX1 + WhammysticDeck(i - 1)
-				tempX2 = tempX2 + WhammysticDeck(i)
+				tempX1 = tempX1 + wdeck(i - 1)
+				tempX2 = tempX2 + wdeck(i)
 				Dim textDeck As String
 				Dim textsizeDeck As SizeF
 				Dim x_StringDeck, y_StringDeck As Short
