@@ -20,7 +20,7 @@ Partial Friend Class frmBracing
             ' Internal braces
             If IntBrcGrid.get_TextMatrix(a, 1) = vbNullString Then
                 strMessage = "Missing location entry for Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -28,7 +28,7 @@ Partial Friend Class frmBracing
         For a = 1 To intIbrcFrm
             If IntBrcGrid.get_TextMatrix(a, 2) = vbNullString Then
                 strMessage = "Missing type entry for Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -36,7 +36,7 @@ Partial Friend Class frmBracing
         For a = 1 To intIbrcFrm
             If IntBrcGrid.get_TextMatrix(a, 3) = vbNullString Then
                 strMessage = "Missing area entry for Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -45,7 +45,7 @@ Partial Friend Class frmBracing
             ' External braces
             If ExtBrcGrid.get_TextMatrix(a, 1) = vbNullString Then
                 strMessage = "Missing location entry for External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -53,7 +53,7 @@ Partial Friend Class frmBracing
         For a = 1 To intEbrcFrm
             If ExtBrcGrid.get_TextMatrix(a, 2) = vbNullString Then
                 strMessage = "Missing type entry for External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -61,7 +61,7 @@ Partial Friend Class frmBracing
         For a = 1 To intEbrcFrm
             If ExtBrcGrid.get_TextMatrix(a, 3) = vbNullString Then
                 strMessage = "Missing area entry for External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -70,7 +70,7 @@ Partial Friend Class frmBracing
             ' Top Lateral braces
             If TplBrcGrid.get_TextMatrix(a, 1) = vbNullString Then
                 strMessage = "Missing start location for Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -78,7 +78,7 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If TplBrcGrid.get_TextMatrix(a, 2) = vbNullString Then
                 strMessage = "Missing end location for Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -86,7 +86,7 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If TplBrcGrid.get_TextMatrix(a, 3) = vbNullString Then
                 strMessage = "Missing type entry for Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -94,7 +94,7 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If TplBrcGrid.get_TextMatrix(a, 4) = vbNullString Then
                 strMessage = "Missing area entry for Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -103,7 +103,7 @@ Partial Friend Class frmBracing
             ' Web Stiffeners
             If WebStfGrid.get_TextMatrix(a, 1) = vbNullString Then
                 strMessage = "Missing location entry for Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -111,7 +111,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If WebStfGrid.get_TextMatrix(a, 2) = vbNullString Then
                 strMessage = "Missing width entry for Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -119,7 +119,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If WebStfGrid.get_TextMatrix(a, 3) = vbNullString Then
                 strMessage = "Missing thickness entry for Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Missing Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             End If
         Next
@@ -128,15 +128,15 @@ Partial Friend Class frmBracing
         For a = 1 To intIbrcFrm
             If Not IsNumeric(Me.IntBrcGrid.get_TextMatrix(a, 1)) Then
                 strMessage = "Please enter a real number for the location of Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
 
         For a = 1 To intIbrcFrm
-            If Not IsNumeric(Me.IntBrcGrid.get_TextMatrix(a, 2)) OrElse Math.Abs(CDbl(Me.IntBrcGrid.get_TextMatrix(a, 2))) > 32767 Then
+            If Not IsNumeric(Me.IntBrcGrid.get_TextMatrix(a, 2)) OrElse Math.Abs(CDbl(Me.IntBrcGrid.get_TextMatrix(a, 2))) > Short.MaxValue Then
                 strMessage = "Please enter a real number for the type of Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -144,7 +144,7 @@ Partial Friend Class frmBracing
         For a = 1 To intIbrcFrm
             If Not IsNumeric(Me.IntBrcGrid.get_TextMatrix(a, 3)) Then
                 strMessage = "Please enter a real number for the area of Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -153,15 +153,15 @@ Partial Friend Class frmBracing
         For a = 1 To intEbrcFrm
             If Not IsNumeric(Me.ExtBrcGrid.get_TextMatrix(a, 1)) Then
                 strMessage = "Please enter a real number for the location of External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
 
         For a = 1 To intEbrcFrm
-            If Not IsNumeric(Me.ExtBrcGrid.get_TextMatrix(a, 2)) OrElse Math.Abs(CDbl(Me.ExtBrcGrid.get_TextMatrix(a, 2))) > 32767 Then
+            If Not IsNumeric(Me.ExtBrcGrid.get_TextMatrix(a, 2)) OrElse Math.Abs(CDbl(Me.ExtBrcGrid.get_TextMatrix(a, 2))) > Short.MaxValue Then
                 strMessage = "Please enter a real number for the type of External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -169,7 +169,7 @@ Partial Friend Class frmBracing
         For a = 1 To intEbrcFrm
             If Not IsNumeric(Me.ExtBrcGrid.get_TextMatrix(a, 3)) Then
                 strMessage = "Please enter a real number for the area of External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -178,7 +178,7 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 1)) Then
                 strMessage = "Please enter a real number for the start location of Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -186,15 +186,15 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 2)) Then
                 strMessage = "Please enter a real number for the end location of Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
 
         For a = 1 To intTbrcFrm
-            If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 3)) OrElse Math.Abs(CDbl(Me.TplBrcGrid.get_TextMatrix(a, 3))) > 32767 Then
+            If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 3)) OrElse Math.Abs(CDbl(Me.TplBrcGrid.get_TextMatrix(a, 3))) > Short.MaxValue Then
                 strMessage = "Please enter a real number for the type of Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -202,7 +202,7 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If Not IsNumeric(Me.TplBrcGrid.get_TextMatrix(a, 4)) Then
                 strMessage = "Please enter a real number for the area of Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -210,7 +210,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If Not IsNumeric(Me.WebStfGrid.get_TextMatrix(a, 1)) Then
                 strMessage = "Please enter a real number for the location of Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -218,7 +218,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If Not IsNumeric(Me.WebStfGrid.get_TextMatrix(a, 2)) Then
                 strMessage = "Please enter a real number for the width of Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -227,7 +227,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If Not IsNumeric(Me.WebStfGrid.get_TextMatrix(a, 3)) Then
                 strMessage = "Please enter a real number for the thickness of Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -241,7 +241,7 @@ Partial Friend Class frmBracing
             ' zero.
             If CSng(Me.IntBrcGrid.get_TextMatrix(a, 3)) = 0 Then
                 strMessage = "Please enter a nonzero area for Internal Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -249,7 +249,7 @@ Partial Friend Class frmBracing
         For a = 1 To intEbrcFrm
             If CSng(Me.ExtBrcGrid.get_TextMatrix(a, 3)) = 0 Then
                 strMessage = "Please enter a nonzero area for External Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -257,7 +257,7 @@ Partial Friend Class frmBracing
         For a = 1 To intTbrcFrm
             If CSng(Me.TplBrcGrid.get_TextMatrix(a, 4)) = 0 Then
                 strMessage = "Please enter a nonzero area for Top Lateral Brace " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -265,7 +265,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If CSng(Me.WebStfGrid.get_TextMatrix(a, 2)) = 0 Then
                 strMessage = "Please enter a nonzero width for Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -273,7 +273,7 @@ Partial Friend Class frmBracing
         For a = 1 To intWbstFrm
             If CSng(Me.WebStfGrid.get_TextMatrix(a, 3)) = 0 Then
                 strMessage = "Please enter a nonzero thickness for Web Stiffener " & CStr(a)
-                MsgBox(strMessage, 16, "Invalid Input")
+                MsgBox(strMessage, MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
         Next
@@ -381,8 +381,8 @@ Partial Friend Class frmBracing
         End If
         ' Text that is not a number, or too large for a type, is refused with a message and the
         ' grid is left unchanged.
-        If Not IsNumeric(txtTypeIntBrc.Text) OrElse Math.Abs(CDbl(txtTypeIntBrc.Text)) > 32767 Then
-            MsgBox("Please enter a whole number for the type of the Internal Braces", 16, "Invalid Input")
+        If Not IsNumeric(txtTypeIntBrc.Text) OrElse Math.Abs(CDbl(txtTypeIntBrc.Text)) > Short.MaxValue Then
+            MsgBox("Please enter a whole number for the type of the Internal Braces", MsgBoxStyle.Critical, "Invalid Input")
             Exit Sub
         End If
 
@@ -402,8 +402,8 @@ Partial Friend Class frmBracing
         If txtTypeExtBrc.Text = vbNullString Then
             Exit Sub
         End If
-        If Not IsNumeric(txtTypeExtBrc.Text) OrElse Math.Abs(CDbl(txtTypeExtBrc.Text)) > 32767 Then
-            MsgBox("Please enter a whole number for the type of the External Braces", 16, "Invalid Input")
+        If Not IsNumeric(txtTypeExtBrc.Text) OrElse Math.Abs(CDbl(txtTypeExtBrc.Text)) > Short.MaxValue Then
+            MsgBox("Please enter a whole number for the type of the External Braces", MsgBoxStyle.Critical, "Invalid Input")
             Exit Sub
         End If
 
@@ -480,7 +480,7 @@ Partial Friend Class frmBracing
             Exit Sub
         End If
         If Not IsNumeric(txtWidthWebStf.Text) Then
-            MsgBox("Please enter a real number for the width of the Web Stiffeners", 16, "Invalid Input")
+            MsgBox("Please enter a real number for the width of the Web Stiffeners", MsgBoxStyle.Critical, "Invalid Input")
             Exit Sub
         End If
 
@@ -497,7 +497,7 @@ Partial Friend Class frmBracing
             Exit Sub
         End If
         If Not IsNumeric(txtThWebStf.Text) Then
-            MsgBox("Please enter a real number for the thickness of the Web Stiffeners", 16, "Invalid Input")
+            MsgBox("Please enter a real number for the thickness of the Web Stiffeners", MsgBoxStyle.Critical, "Invalid Input")
             Exit Sub
         End If
 

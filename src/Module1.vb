@@ -659,67 +659,67 @@ ReadFailed:
         ' For strings, = Nothing is also true for an empty string, so a blank name is rejected
         ' too.
         If strPrname = Nothing Then
-            MsgBox("Please enter Project Name", 16, "Invalid Input")
+            MsgBox("Please enter Project Name", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If intNgird <> 1 And intNgird <> 2 Then
-            MsgBox("Please choose the Number of Girders", 16, "Invalid Input")
+            MsgBox("Please choose the Number of Girders", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         ' Zero passes. Only negative values fail, including the -1 set by ClearData.
         If sngRcurv < 0 Then
-            MsgBox("Please enter a positive or zero Radius of Curvature", 16, "Invalid Input")
+            MsgBox("Please enter a positive or zero Radius of Curvature", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If dblLgbr <= 0 Then
-            MsgBox("Please enter a nonzero Bridge Length", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Bridge Length", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If intNgird = 2 And sngOffset <= 0 Then
-            MsgBox("Please enter a nonzero Girder Offset", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Girder Offset", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If sngWebd <= 0 Then
-            MsgBox("Please enter a nonzero Web Depth", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Web Depth", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If sngBotfl <= 0 Then
-            MsgBox("Please enter a nonzero Bottom Flange Width", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Bottom Flange Width", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If sngTopl <= 0 Then
-            MsgBox("Please enter a nonzero Top Width", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Top Width", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
         If sngTfw <= 0 Then
-            MsgBox("Please enter a nonzero Top Flange Width", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Top Flange Width", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If sngDeckw <= 0 Then
-            MsgBox("Please enter a nonzero Deck Width", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Deck Width", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If sngDeckt <= 0 Then
-            MsgBox("Please enter a nonzero Deck Thickness", 16, "Invalid Input")
+            MsgBox("Please enter a nonzero Deck Thickness", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
@@ -737,19 +737,19 @@ ReadFailed:
         End If
 
         If sngTopl <= sngTfw Then
-            MsgBox("Top Width must be greater than the Top Flange Width", 16, "Invalid Input")
+            MsgBox("Top Width must be greater than the Top Flange Width", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         Else
             ' One girder: the deck must be wider than the top width plus the top flange width.
             ' Example: 10 + 1 needs a deck wider than 11.
             If intNgird = 1 And sngDeckw <= (sngTopl + sngTfw) Then
-                MsgBox("Deck Width must be greater than the Top Width plus the Top Flange Width", 16, "Invalid Input")
+                MsgBox("Deck Width must be greater than the Top Width plus the Top Flange Width", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
             If intNgird = 2 And sngDeckw <= (2 * sngOffset + sngTopl + sngTfw) Then
-                MsgBox("Deck Width must be greater than twice the Offset plus the Top Width plus the Top Flange Width", 16, "Invalid Input")
+                MsgBox("Deck Width must be greater than twice the Offset plus the Top Width plus the Top Flange Width", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -757,14 +757,14 @@ ReadFailed:
             ' Two girders: twice the offset must exceed the top width plus the top flange width.
             ' Example: offset 6 with 10 and 1 passes because 12 > 11.
             If intNgird = 2 And (2 * sngOffset) <= (sngTopl + sngTfw) Then
-                MsgBox("Offset must be greater than one-half the Top Width and Top Flange Width", 16, "Invalid Input")
+                MsgBox("Offset must be greater than one-half the Top Width and Top Flange Width", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
         End If
 
         If intNofWebThk <= 0 Then
-            MsgBox("Number of Web Properties must be greater than zero", 16, "Invalid Input")
+            MsgBox("Number of Web Properties must be greater than zero", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
@@ -774,7 +774,7 @@ ReadFailed:
             ' feet it keeps at least 24 inches, because cutting x + 2 to an even foot gives
             ' exactly 2 more than cutting x.
             If dblLenWebThk(intAtmp) < 2.0 Then
-                MsgBox("Length of Web " & intAtmp & " must not be less than two feet", 16, "Invalid Input")
+                MsgBox("Length of Web " & intAtmp & " must not be less than two feet", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -782,21 +782,21 @@ ReadFailed:
 
         For intAtmp = 1 To intNofWebThk
             If sngThkWebThk(intAtmp) <= 0 Then
-                MsgBox("Thickness of Web " & intAtmp & " must be positive", 16, "Invalid Input")
+                MsgBox("Thickness of Web " & intAtmp & " must be positive", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
         Next
 
         If intNofBtfThk <= 0 Then
-            MsgBox("Number of Bottom Flange Properties must be greater than zero", 16, "Invalid Input")
+            MsgBox("Number of Bottom Flange Properties must be greater than zero", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         For intAtmp = 1 To intNofBtfThk
             If dblLenBtfThk(intAtmp) < 2.0 Then
-                MsgBox("Length of Bottom Flange " & intAtmp & " must not be less than two feet", 16, "Invalid Input")
+                MsgBox("Length of Bottom Flange " & intAtmp & " must not be less than two feet", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -804,7 +804,7 @@ ReadFailed:
 
         For intAtmp = 1 To intNofBtfThk
             If sngThkBtfThk(intAtmp) <= 0 Then
-                MsgBox("Thickness of Bottom Flange " & intAtmp & " must be positive", 16, "Invalid Input")
+                MsgBox("Thickness of Bottom Flange " & intAtmp & " must be positive", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -812,14 +812,14 @@ ReadFailed:
 
 
         If intNofTpfThk <= 0 Then
-            MsgBox("Number of Top Flange Properties must be greater than zero", 16, "Invalid Input")
+            MsgBox("Number of Top Flange Properties must be greater than zero", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         For intAtmp = 1 To intNofTpfThk
             If dblLenTpfThk(intAtmp) < 2.0 Then
-                MsgBox("Length of Top Flange " & intAtmp & " must not be less than two feet", 16, "Invalid Input")
+                MsgBox("Length of Top Flange " & intAtmp & " must not be less than two feet", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -827,7 +827,7 @@ ReadFailed:
 
         For intAtmp = 1 To intNofTpfThk
             If sngThkTpfThk(intAtmp) <= 0 Then
-                MsgBox("Thickness of Top Flange " & intAtmp & " must be positive", 16, "Invalid Input")
+                MsgBox("Thickness of Top Flange " & intAtmp & " must be positive", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -842,7 +842,7 @@ ReadFailed:
         ' tolerance is used for every length sum and location check below.
         If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Web lengths is not equal to the Bridge Length"
-            MsgBox(strTemp, 16, "Invalid Input")
+            MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
@@ -854,7 +854,7 @@ ReadFailed:
         Next
         If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Bottom Flange lengths is not equal to the Bridge Length"
-            MsgBox(strTemp, 16, "Invalid Input")
+            MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
@@ -865,7 +865,7 @@ ReadFailed:
         Next
         If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Top Flange lengths is not equal to the Bridge Length"
-            MsgBox(strTemp, 16, "Invalid Input")
+            MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
@@ -874,7 +874,7 @@ ReadFailed:
             For intAtmp = 1 To intNofIntBrc
                 If dblLocIntBrc(intAtmp) > (dblLgbr + 0.1) Then
                     strTemp = "Location of Internal Brace " & intAtmp & " is greater than Bridge Length"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -885,7 +885,7 @@ ReadFailed:
                 ' 2.
                 If intTypeIntBrc(intAtmp) <> 1 Then
                     strTemp = "Type of Internal Brace " & intAtmp & " is illegal"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -894,7 +894,7 @@ ReadFailed:
             For intAtmp = 1 To intNofIntBrc
                 If sngAreaIntBrc(intAtmp) <= 0 Then
                     strTemp = "Area of Internal Brace " & intAtmp & " should be positive"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -906,7 +906,7 @@ ReadFailed:
             For intAtmp = 1 To intNofExtBrc
                 If dblLocExtBrc(intAtmp) > (dblLgbr + 0.1) Then
                     strTemp = "Location of External Brace " & intAtmp & " is greater than Bridge Length"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -915,7 +915,7 @@ ReadFailed:
             For intAtmp = 1 To intNofExtBrc
                 If intTypeExtBrc(intAtmp) <> 1 Then
                     strTemp = "Type of External Brace " & intAtmp & " is illegal"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -924,7 +924,7 @@ ReadFailed:
             For intAtmp = 1 To intNofExtBrc
                 If sngAreaExtBrc(intAtmp) <= 0 Then
                     strTemp = "Area of External Brace " & intAtmp & " should be positive"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -936,7 +936,7 @@ ReadFailed:
             For intAtmp = 1 To intNofTplBrc
                 If dblLoc1TplBrc(intAtmp) > (dblLgbr + 0.1) Then
                     strTemp = "Location 1 of Top Lateral Brace " & intAtmp & " is greater than Bridge Length"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -945,7 +945,7 @@ ReadFailed:
             For intAtmp = 1 To intNofTplBrc
                 If dblLoc2TplBrc(intAtmp) > (dblLgbr + 0.1) Then
                     strTemp = "Location 2 of Top Lateral Brace " & intAtmp & " is greater than Bridge Length"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -954,7 +954,7 @@ ReadFailed:
             For intAtmp = 1 To intNofTplBrc
                 If dblLoc2TplBrc(intAtmp) < dblLoc1TplBrc(intAtmp) Then
                     strTemp = "Location 2 of Top Lateral Brace " & intAtmp & " is less than Location 1"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -963,7 +963,7 @@ ReadFailed:
             For intAtmp = 1 To intNofTplBrc
                 If intTypeTplBrc(intAtmp) <> 1 And intTypeTplBrc(intAtmp) <> 2 Then
                     strTemp = "Type of Top Lateral Brace " & intAtmp & " is illegal"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -972,7 +972,7 @@ ReadFailed:
             For intAtmp = 1 To intNofTplBrc
                 If sngAreaTplBrc(intAtmp) <= 0 Then
                     strTemp = "Area of Top Lateral Brace " & intAtmp & " should be positive"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -984,7 +984,7 @@ ReadFailed:
             For intAtmp = 1 To intNofWebStf
                 If dblLocWebStf(intAtmp) > (dblLgbr + 0.1) Then
                     strTemp = "Location of Web Stiffener " & intAtmp & " is greater than Bridge Length"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -993,7 +993,7 @@ ReadFailed:
             For intAtmp = 1 To intNofWebStf
                 If sngWidthWebStf(intAtmp) <= 0 Then
                     strTemp = "Width of Web Stiffener " & intAtmp & " should be positive"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -1002,7 +1002,7 @@ ReadFailed:
             For intAtmp = 1 To intNofWebStf
                 If sngThWebStf(intAtmp) <= 0 Then
                     strTemp = "Thickness of Web Stiffener " & intAtmp & " should be positive"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -1013,14 +1013,14 @@ ReadFailed:
         ' ft.
         If intNofSupport < 2 Then
             strTemp = "Must have at least two supports"
-            MsgBox(strTemp, 16, "Invalid Input")
+            MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
         For intAtmp = 1 To intNofSupport
             If dblLocSupport(intAtmp) > (dblLgbr + 0.1) Then
                 strTemp = "Location of Support " & intAtmp & " is greater than Bridge Length"
-                MsgBox(strTemp, 16, "Invalid Input")
+                MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -1032,7 +1032,7 @@ ReadFailed:
                 ' locations to whole feet. Locations of 10.2 and 10.8 count as the same.
                 If Int(dblLocSupport(intAtmp)) = Int(dblLocSupport(intBtmp)) Then
                     strTemp = "Location of Support " & intAtmp & " is same as location of Support " & intBtmp
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
@@ -1040,14 +1040,14 @@ ReadFailed:
         Next
 
         If intNofStdSpc <= 0 Then
-            MsgBox("Number of Stud Properties must be greater than zero", 16, "Invalid Input")
+            MsgBox("Number of Stud Properties must be greater than zero", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         For intAtmp = 1 To intNofStdSpc
             If dblLenStdSpc(intAtmp) < 2.0 Then
-                MsgBox("Length of Stud Property " & intAtmp & " must not be less than two feet", 16, "Invalid Input")
+                MsgBox("Length of Stud Property " & intAtmp & " must not be less than two feet", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -1059,14 +1059,14 @@ ReadFailed:
         Next
         If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the lengths of Stud Properties is not equal to the Bridge Length"
-            MsgBox(strTemp, 16, "Invalid Input")
+            MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         For intAtmp = 1 To intNofStdSpc
             If intSpcStdSpc(intAtmp) <= 0 Then
-                MsgBox("Spacing of Stud Property " & intAtmp & " must be a positive value  ", 16, "Invalid Input")
+                MsgBox("Spacing of Stud Property " & intAtmp & " must be a positive value  ", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -1074,27 +1074,27 @@ ReadFailed:
 
         For intAtmp = 1 To intNofStdSpc
             If intNofStdFlg(intAtmp) <= 0 Then
-                MsgBox("Number of studs per flange for Stud Property " & intAtmp & " must be a positive value  ", 16, "Invalid Input")
+                MsgBox("Number of studs per flange for Stud Property " & intAtmp & " must be a positive value  ", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
         Next
 
         If intNofRuns <= 0 Then
-            MsgBox("Number of Runs must be greater than zero", 16, "Invalid Input")
+            MsgBox("Number of Runs must be greater than zero", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         If intNofDeck <= 0 Then
-            MsgBox("Number of Deck Properties must be greater than zero", 16, "Invalid Input")
+            MsgBox("Number of Deck Properties must be greater than zero", MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
 
         For intAtmp = 1 To intNofDeck
             If dblLenofPour(intAtmp) < 2.0 Then
-                MsgBox("Length of Deck Property " & intAtmp & " must not be less than two feet  ", 16, "Invalid Input")
+                MsgBox("Length of Deck Property " & intAtmp & " must not be less than two feet  ", MsgBoxStyle.Critical, "Invalid Input")
                 blnCorrectInput = False
                 Exit Sub
             End If
@@ -1106,7 +1106,7 @@ ReadFailed:
         Next
         If (dblTempLen < (dblLgbr - 0.1)) Or (dblTempLen > (dblLgbr + 0.1)) Then
             strTemp = "The sum of the Deck Lengths is not equal to the Bridge Length"
-            MsgBox(strTemp, 16, "Invalid Input")
+            MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
             blnCorrectInput = False
             Exit Sub
         End If
@@ -1119,21 +1119,21 @@ ReadFailed:
                 ' 1.0E-05 for a zero modulus or stiffness.
                 If sngConcMod(intAtmp, intBtmp) < 0.0 Then
                     strTemp = "The Concrete Modulus of Deck " & intBtmp & " in Analysis " & intAtmp & " cannot be negative"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
 
                 If sngStdStf(intAtmp, intBtmp) < 0.0 Then
                     strTemp = "The Stud Stiffness of Deck " & intBtmp & " in Analysis " & intAtmp & " cannot be negative"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If
 
                 If sngPourLoad(intAtmp, intBtmp) < 0.0 Then
                     strTemp = "The Loading of Deck " & intBtmp & " in Analysis " & intAtmp & " cannot be negative"
-                    MsgBox(strTemp, 16, "Invalid Input")
+                    MsgBox(strTemp, MsgBoxStyle.Critical, "Invalid Input")
                     blnCorrectInput = False
                     Exit Sub
                 End If

@@ -116,7 +116,7 @@ Friend Class frmAnlySummary
 			For m = 1 To 3 * intOutNofRuns - 1
 				' Alignment 4 centers the text in every data and spacer column. Column 0 keeps its
 				' own alignment.
-				SummaryGrid.set_ColAlignment(m, 4)
+				SummaryGrid.set_ColAlignment(m, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 			Next m
 			If intOutNofRuns > 1 Then
 				For m = 2 To intOutNofRuns
@@ -362,7 +362,7 @@ Friend Class frmAnlySummary
 			SummaryGrid.Cols = intOutNofRuns * 3
 			SummaryGrid.FixedCols = 1
 			For m = 1 To 3 * intOutNofRuns - 1
-				SummaryGrid.set_ColAlignment(m, 4)
+				SummaryGrid.set_ColAlignment(m, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 			Next m
 			If intOutNofRuns > 1 Then
 				For m = 2 To intOutNofRuns

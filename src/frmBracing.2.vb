@@ -73,10 +73,10 @@ Partial Friend Class frmBracing
             IntBrcGrid.set_TextMatrix(0, 1, "Location (ft)")
             IntBrcGrid.set_TextMatrix(0, 2, "Type")
             IntBrcGrid.set_TextMatrix(0, 3, "Area (sq.in.)")
-            IntBrcGrid.set_ColAlignment(0, 4)
-            IntBrcGrid.set_ColAlignment(1, 4)
-            IntBrcGrid.set_ColAlignment(2, 4)
-            IntBrcGrid.set_ColAlignment(3, 4)
+            IntBrcGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            IntBrcGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            IntBrcGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            IntBrcGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
             Me.Show()
 
@@ -123,10 +123,10 @@ Partial Friend Class frmBracing
                 ExtBrcGrid.set_TextMatrix(0, 1, "Location (ft)")
                 ExtBrcGrid.set_TextMatrix(0, 2, "Type")
                 ExtBrcGrid.set_TextMatrix(0, 3, "Area (sq.in.)")
-                ExtBrcGrid.set_ColAlignment(0, 4)
-                ExtBrcGrid.set_ColAlignment(1, 4)
-                ExtBrcGrid.set_ColAlignment(2, 4)
-                ExtBrcGrid.set_ColAlignment(3, 4)
+                ExtBrcGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+                ExtBrcGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+                ExtBrcGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+                ExtBrcGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
                 Me.Show()
 
@@ -172,11 +172,11 @@ Partial Friend Class frmBracing
             TplBrcGrid.set_TextMatrix(0, 2, "End (ft)")
             TplBrcGrid.set_TextMatrix(0, 3, "Type")
             TplBrcGrid.set_TextMatrix(0, 4, "Area (sq.in.)")
-            TplBrcGrid.set_ColAlignment(0, 4)
-            TplBrcGrid.set_ColAlignment(1, 4)
-            TplBrcGrid.set_ColAlignment(2, 4)
-            TplBrcGrid.set_ColAlignment(3, 4)
-            TplBrcGrid.set_ColAlignment(4, 4)
+            TplBrcGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            TplBrcGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            TplBrcGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            TplBrcGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            TplBrcGrid.set_ColAlignment(4, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
             Me.Show()
 
@@ -215,10 +215,10 @@ Partial Friend Class frmBracing
             WebStfGrid.set_TextMatrix(0, 1, "Location (ft)")
             WebStfGrid.set_TextMatrix(0, 2, "Width (in)")
             WebStfGrid.set_TextMatrix(0, 3, "Thickness")
-            WebStfGrid.set_ColAlignment(0, 4)
-            WebStfGrid.set_ColAlignment(1, 4)
-            WebStfGrid.set_ColAlignment(2, 4)
-            WebStfGrid.set_ColAlignment(3, 4)
+            WebStfGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            WebStfGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            WebStfGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            WebStfGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
             Me.Show()
 

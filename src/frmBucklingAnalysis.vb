@@ -40,11 +40,11 @@ Friend Class frmBucklingAnalysis
 
         ' Checks run in this order so that CSng only ever sees non-empty numeric text.
         If txtNofEigen.Text = vbNullString Then
-            MsgBox("Please enter the number of modes", 16, "Missing Input")
+            MsgBox("Please enter the number of modes", MsgBoxStyle.Critical, "Missing Input")
         ElseIf Not IsNumeric(txtNofEigen.Text) Then
-            MsgBox("Please enter a real number for the number of modes", 16, "Invalid Input")
+            MsgBox("Please enter a real number for the number of modes", MsgBoxStyle.Critical, "Invalid Input")
         ElseIf CSng(txtNofEigen.Text) < 1 Or CSng(txtNofEigen.Text) > 5 Then
-            MsgBox("Please enter a number between one and five", 16, "Invalid Input")
+            MsgBox("Please enter a number between one and five", MsgBoxStyle.Critical, "Invalid Input")
         Else
             ' The range check above keeps this between 1 and 5.
             intNofEigvecs = CInt(txtNofEigen.Text)

@@ -98,11 +98,11 @@ Friend Class frmCsecForces
 		
 		CsecForGrid.set_TextMatrix(0, 0, "Location (ft)")
 		' Alignment 4 is centre-centre in FlexGrid. Column 0 and every run column get it.
-		CsecForGrid.set_ColAlignment(0, 4)
+		CsecForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		
 		For i = 1 To intOutNofRuns
 			CsecForGrid.set_TextMatrix(0, i, "Analysis " & CStr(i))
-			CsecForGrid.set_ColAlignment(i, 4)
+			CsecForGrid.set_ColAlignment(i, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next 
 		
 		For row = 1 To intCsec
@@ -141,11 +141,11 @@ Friend Class frmCsecForces
 		CsecForGrid.Rows = intCsec + 1
 		
 		CsecForGrid.set_TextMatrix(0, 0, "Location (ft)")
-		CsecForGrid.set_ColAlignment(0, 4)
+		CsecForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		
 		For i = 1 To intOutNofRuns
 			CsecForGrid.set_TextMatrix(0, i, "Analysis " & CStr(i))
-			CsecForGrid.set_ColAlignment(i, 4)
+			CsecForGrid.set_ColAlignment(i, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next 
 		
 		For row = 1 To intCsec
@@ -180,11 +180,11 @@ Friend Class frmCsecForces
 		CsecForGrid.Rows = intCsec + 1
 		
 		CsecForGrid.set_TextMatrix(0, 0, "Location (ft)")
-		CsecForGrid.set_ColAlignment(0, 4)
+		CsecForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		
 		For i = 1 To intOutNofRuns
 			CsecForGrid.set_TextMatrix(0, i, "Analysis " & CStr(i))
-			CsecForGrid.set_ColAlignment(i, 4)
+			CsecForGrid.set_ColAlignment(i, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next 
 		
 		For row = 1 To intCsec

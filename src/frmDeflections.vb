@@ -80,11 +80,11 @@ Friend Class frmDeflections
         DeflectionGrid.Rows = intCsec + 1
         DeflectionGrid.set_TextMatrix(0, 0, "Location (ft)")
         ' Alignment 4 centres the column both ways.
-        DeflectionGrid.set_ColAlignment(0, 4)
+        DeflectionGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
         For intCol = 1 To intOutNofRuns
             DeflectionGrid.set_TextMatrix(0, intCol, "Analysis " & CStr(intCol))
-            DeflectionGrid.set_ColAlignment(intCol, 4)
+            DeflectionGrid.set_ColAlignment(intCol, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
         Next
 
         For intRow = 1 To intCsec
@@ -110,11 +110,11 @@ Friend Class frmDeflections
         DeflectionGrid.Cols = intOutNofRuns + 1
         DeflectionGrid.Rows = intCsec + 1
         DeflectionGrid.set_TextMatrix(0, 0, "Location (ft)")
-        DeflectionGrid.set_ColAlignment(0, 4)
+        DeflectionGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
         For intCol = 1 To intOutNofRuns
             DeflectionGrid.set_TextMatrix(0, intCol, "After Aly " & CStr(intCol))
-            DeflectionGrid.set_ColAlignment(intCol, 4)
+            DeflectionGrid.set_ColAlignment(intCol, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
         Next
 
         For intRow = 1 To intCsec

@@ -49,13 +49,13 @@ Friend Class frmExternalBrace
 		ExtForGrid.set_TextMatrix(0, 2, "Loc (ft)")
 		ExtForGrid.set_TextMatrix(0, 3, " ")
 		' Alignment 4 centres the column both ways.
-		ExtForGrid.set_ColAlignment(0, 4)
-		ExtForGrid.set_ColAlignment(1, 4)
-		ExtForGrid.set_ColAlignment(2, 4)
-		ExtForGrid.set_ColAlignment(3, 4)
+		ExtForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		ExtForGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		ExtForGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		ExtForGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		For intRun = 1 To intOutNofRuns
 			ExtForGrid.set_TextMatrix(0, 3 + intRun, "Analysis " & CStr(intRun))
-			ExtForGrid.set_ColAlignment(3 + intRun, 4)
+			ExtForGrid.set_ColAlignment(3 + intRun, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next 
 		
 		For intIndex = 1 To intOutNofExtBrc
@@ -94,13 +94,13 @@ Friend Class frmExternalBrace
 		ExtForGrid.set_TextMatrix(0, 1, "Type")
 		ExtForGrid.set_TextMatrix(0, 2, "Loc (ft)")
 		ExtForGrid.set_TextMatrix(0, 3, " ")
-		ExtForGrid.set_ColAlignment(0, 4)
-		ExtForGrid.set_ColAlignment(1, 4)
-		ExtForGrid.set_ColAlignment(2, 4)
-		ExtForGrid.set_ColAlignment(3, 4)
+		ExtForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		ExtForGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		ExtForGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		ExtForGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		For intRun = 1 To intOutNofRuns
 			ExtForGrid.set_TextMatrix(0, 3 + intRun, "Analysis " & CStr(intRun))
-			ExtForGrid.set_ColAlignment(3 + intRun, 4)
+			ExtForGrid.set_ColAlignment(3 + intRun, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next 
 		
 		For intIndex = 1 To intOutNofExtBrc

@@ -103,16 +103,16 @@ Friend Class frmInternalBrace
 		IntForGrid.set_TextMatrix(0, 1, "Type")
 		IntForGrid.set_TextMatrix(0, 2, "Loc (ft)")
 		IntForGrid.set_TextMatrix(0, 3, " ")
-		IntForGrid.set_ColAlignment(0, 4)
-		IntForGrid.set_ColAlignment(1, 4)
-		IntForGrid.set_ColAlignment(2, 4)
-		IntForGrid.set_ColAlignment(3, 4)
+		IntForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		IntForGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		IntForGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		IntForGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
 		For q = 1 To intOutNofRuns
 			IntForGrid.set_TextMatrix(0, 3 + q, "Analysis " & CStr(q))
 			'the cells of the grid are left aligned
 			'this next line right aligns the cells for the forces
-			IntForGrid.set_ColAlignment(3 + q, 4)
+			IntForGrid.set_ColAlignment(3 + q, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next q
 
 		For q = 1 To intOutNofIntBrc
@@ -161,16 +161,16 @@ Friend Class frmInternalBrace
 		IntForGrid.set_TextMatrix(0, 1, "Type")
 		IntForGrid.set_TextMatrix(0, 2, "Loc (ft)")
 		IntForGrid.set_TextMatrix(0, 3, " ")
-		IntForGrid.set_ColAlignment(0, 4)
-		IntForGrid.set_ColAlignment(1, 4)
-		IntForGrid.set_ColAlignment(2, 4)
-		IntForGrid.set_ColAlignment(3, 4)
+		IntForGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		IntForGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		IntForGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		IntForGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
 		For q = 1 To intOutNofRuns
 			IntForGrid.set_TextMatrix(0, 3 + q, "Analysis " & CStr(q))
 			'the cells of the grid are left aligned
 			'this next line right aligns the cells for the forces
-			IntForGrid.set_ColAlignment(3 + q, 4)
+			IntForGrid.set_ColAlignment(3 + q, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next q
 
 		For q = 1 To intOutNofIntBrc

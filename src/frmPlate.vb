@@ -95,9 +95,9 @@ Partial Friend Class frmPlate
 
         WebGrid.set_TextMatrix(0, 1, "Length (ft)")
         WebGrid.set_TextMatrix(0, 2, "Thickness (in)")
-        WebGrid.set_ColAlignment(0, 4) 'Center Horizontally
-        WebGrid.set_ColAlignment(1, 4) 'Center Horizontally
-        WebGrid.set_ColAlignment(2, 4) 'Center Horizontally
+        WebGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
+        WebGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
+        WebGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
         ' FlexGrid column widths are in twips.
         WebGrid.set_ColWidth(0, 800)
         WebGrid.set_ColWidth(2, 1095)
@@ -141,9 +141,9 @@ Partial Friend Class frmPlate
 
         BtfGrid.set_TextMatrix(0, 1, "Length (ft)")
         BtfGrid.set_TextMatrix(0, 2, "Thickness (in)")
-        BtfGrid.set_ColAlignment(0, 4) 'Center Horizontally
-        BtfGrid.set_ColAlignment(1, 4) 'Center Horizontally
-        BtfGrid.set_ColAlignment(2, 4) 'Center Horizontally
+        BtfGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
+        BtfGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
+        BtfGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
         BtfGrid.set_ColWidth(0, 800)
         BtfGrid.set_ColWidth(2, 1095)
         Me.Show()
@@ -179,9 +179,9 @@ Partial Friend Class frmPlate
         End If
         TpfGrid.set_TextMatrix(0, 1, "Length (ft)")
         TpfGrid.set_TextMatrix(0, 2, "Thickness (in)")
-        TpfGrid.set_ColAlignment(0, 4) 'Center Horizontally
-        TpfGrid.set_ColAlignment(1, 4) 'Center Horizontally
-        TpfGrid.set_ColAlignment(2, 4) 'Center Horizontally
+        TpfGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
+        TpfGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
+        TpfGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) 'Center Horizontally
         TpfGrid.set_ColWidth(0, 800)
         TpfGrid.set_ColWidth(2, 1095)
         Me.Show()

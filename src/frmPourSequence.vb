@@ -91,9 +91,9 @@ Partial Friend Class frmPourSequence
                 PourGrid.set_TextMatrix(1, 1 + intRuns * 3 - 2, "Modulus (ksi)")
                 PourGrid.set_TextMatrix(1, 1 + intRuns * 3 - 1, "Stud Stiff.(k/in)")
                 PourGrid.set_TextMatrix(1, 1 + intRuns * 3, "Loading (k/ft)")
-                PourGrid.set_ColAlignment(1 + intRuns * 3 - 2, 4)
-                PourGrid.set_ColAlignment(1 + intRuns * 3 - 1, 4)
-                PourGrid.set_ColAlignment(1 + intRuns * 3, 4)
+                PourGrid.set_ColAlignment(1 + intRuns * 3 - 2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+                PourGrid.set_ColAlignment(1 + intRuns * 3 - 1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+                PourGrid.set_ColAlignment(1 + intRuns * 3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
                 ' Column widths are in twips.
                 PourGrid.set_ColWidth(1 + intRuns * 3 - 2, 1200)
                 PourGrid.set_ColWidth(1 + intRuns * 3 - 1, 1200)
@@ -118,8 +118,8 @@ Partial Friend Class frmPourSequence
 
         ' Set after both branches so the empty-data layout gets this header too.
         PourGrid.set_TextMatrix(1, 1, "Length (ft)") ' Static for all cases
-        PourGrid.set_ColAlignment(0, 4) ' All cells are centered
-        PourGrid.set_ColAlignment(1, 4)
+        PourGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter) ' All cells are centered
+        PourGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 
         ' The form is shown before PositionTextBox1 runs, because focusing the editor box needs a
         ' visible form.
@@ -136,9 +136,9 @@ Partial Friend Class frmPourSequence
             PourGrid.set_TextMatrix(1, 2, "Modulus (ksi)")
             PourGrid.set_TextMatrix(1, 3, "Stud Stiff.(k/in)")
             PourGrid.set_TextMatrix(1, 4, "Loading (k/ft)")
-            PourGrid.set_ColAlignment(2, 4)
-            PourGrid.set_ColAlignment(3, 4)
-            PourGrid.set_ColAlignment(4, 4)
+            PourGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            PourGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+            PourGrid.set_ColAlignment(4, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
             PourGrid.set_ColWidth(2, 1200)
             PourGrid.set_ColWidth(3, 1200)
             PourGrid.set_ColWidth(4, 1200)
@@ -165,9 +165,9 @@ Partial Friend Class frmPourSequence
         PourGrid.set_TextMatrix(1, 1 + intRunsFrm * 3 - 2, "Modulus (ksi)")
         PourGrid.set_TextMatrix(1, 1 + intRunsFrm * 3 - 1, "Stud Stiff.(k/in)")
         PourGrid.set_TextMatrix(1, 1 + intRunsFrm * 3, "Loading (k/ft)")
-        PourGrid.set_ColAlignment(1 + intRunsFrm * 3 - 2, 4)
-        PourGrid.set_ColAlignment(1 + intRunsFrm * 3 - 1, 4)
-        PourGrid.set_ColAlignment(1 + intRunsFrm * 3, 4)
+        PourGrid.set_ColAlignment(1 + intRunsFrm * 3 - 2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+        PourGrid.set_ColAlignment(1 + intRunsFrm * 3 - 1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+        PourGrid.set_ColAlignment(1 + intRunsFrm * 3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
         PourGrid.set_ColWidth(1 + intRunsFrm * 3 - 2, 1200)
         PourGrid.set_ColWidth(1 + intRunsFrm * 3 - 1, 1200)
         PourGrid.set_ColWidth(1 + intRunsFrm * 3, 1200)
@@ -252,10 +252,10 @@ Partial Friend Class frmPourSequence
         For intDeck = 1 To intDeckFrm
             strCell = PourGrid.get_TextMatrix(intDeck + 1, 1)
             If strCell = vbNullString Then
-                MsgBox("Missing length entry for Deck " & CStr(intDeck), 16, "Missing Input")
+                MsgBox("Missing length entry for Deck " & CStr(intDeck), MsgBoxStyle.Critical, "Missing Input")
                 Exit Sub
             ElseIf IsNumeric(strCell) = False Then
-                MsgBox("Please enter a real number for the length of Deck " & CStr(intDeck), 16, "Invalid Input")
+                MsgBox("Please enter a real number for the length of Deck " & CStr(intDeck), MsgBoxStyle.Critical, "Invalid Input")
                 Exit Sub
             End If
             dblTotLen = dblTotLen + CDbl(strCell)
@@ -266,10 +266,10 @@ Partial Friend Class frmPourSequence
                 For intCol = 1 + intRuns * 3 - 2 To 1 + intRuns * 3
                     strCell = PourGrid.get_TextMatrix(intDeck + 1, intCol)
                     If strCell = vbNullString Then
-                        MsgBox("Missing " & PourGrid.get_TextMatrix(1, intCol) & " entry for Deck " & CStr(intDeck) & " of Analysis " & CStr(intRuns), 16, "Missing Input")
+                        MsgBox("Missing " & PourGrid.get_TextMatrix(1, intCol) & " entry for Deck " & CStr(intDeck) & " of Analysis " & CStr(intRuns), MsgBoxStyle.Critical, "Missing Input")
                         Exit Sub
                     ElseIf IsNumeric(strCell) = False Then
-                        MsgBox("Please enter a real number for the " & PourGrid.get_TextMatrix(1, intCol) & " of Deck " & CStr(intDeck) & " of Analysis " & CStr(intRuns), 16, "Invalid Input")
+                        MsgBox("Please enter a real number for the " & PourGrid.get_TextMatrix(1, intCol) & " of Deck " & CStr(intDeck) & " of Analysis " & CStr(intRuns), MsgBoxStyle.Critical, "Invalid Input")
                         Exit Sub
                     End If
                 Next intCol
@@ -277,7 +277,7 @@ Partial Friend Class frmPourSequence
         Next intRuns
 
         If dblTotLen < dblLgbr - 0.1 Or dblTotLen > dblLgbr + 0.1 Then
-            MsgBox("The sum of the deck lengths is not equal to the bridge length", 16, "Invalid Input")
+            MsgBox("The sum of the deck lengths is not equal to the bridge length", MsgBoxStyle.Critical, "Invalid Input")
             Exit Sub
         End If
 

@@ -67,10 +67,10 @@ Public Class frmReactions
 			' 5 rows.
 			ReactionGrid.Rows = intNofSupport + 1
 			ReactionGrid.TextMatrix(0, 0) = "Location (ft)"
-			ReactionGrid.ColAlignment(0) = 4
+			ReactionGrid.ColAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			For j = 1 To intOutNofRuns
 				ReactionGrid.TextMatrix(0, j) = "Analysis " & CStr(j)
-				ReactionGrid.ColAlignment(j) = 4
+				ReactionGrid.ColAlignment(j) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			Next 
 			For i = 1 To intNofSupport
 				ReactionGrid.TextMatrix(i, 0) = CStr(dblLocSupport(i))
@@ -85,13 +85,13 @@ Public Class frmReactions
 			ReactionGrid.Cols = 1 + 2 * intOutNofRuns
 			ReactionGrid.Rows = intNofSupport + 2
 			ReactionGrid.TextMatrix(1, 0) = "Location (ft)"
-			ReactionGrid.ColAlignment(0) = 4
+			ReactionGrid.ColAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			For j = 1 To intOutNofRuns
 				ReactionGrid.TextMatrix(0, 2 * j - 1) = "Analysis " & CStr(j)
 				ReactionGrid.TextMatrix(1, 2 * j - 1) = "Outside"
 				ReactionGrid.TextMatrix(1, 2 * j) = "Inside"
-				ReactionGrid.ColAlignment(2 * j - 1) = 4
-				ReactionGrid.ColAlignment(2 * j) = 4
+				ReactionGrid.ColAlignment(2 * j - 1) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
+				ReactionGrid.ColAlignment(2 * j) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			Next 
 			' Rows 0 and 1 are headers, so support i goes to row i+1.
 			ReactionGrid.FixedRows = 2
@@ -113,10 +113,10 @@ Public Class frmReactions
 			ReactionGrid.Cols = 1 + intOutNofRuns
 			ReactionGrid.Rows = intNofSupport + 1
 			ReactionGrid.TextMatrix(0, 0) = "Location (ft)"
-			ReactionGrid.ColAlignment(0) = 4
+			ReactionGrid.ColAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			For j = 1 To intOutNofRuns
 				ReactionGrid.TextMatrix(0, j) = "Analysis " & CStr(j)
-				ReactionGrid.ColAlignment(j) = 4
+				ReactionGrid.ColAlignment(j) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			Next 
 			For i = 1 To intNofSupport
 				ReactionGrid.TextMatrix(i, 0) = CStr(dblLocSupport(i))
@@ -128,13 +128,13 @@ Public Class frmReactions
 			ReactionGrid.Cols = 1 + 2 * intOutNofRuns
 			ReactionGrid.Rows = intNofSupport + 2
 			ReactionGrid.TextMatrix(1, 0) = "Location (ft)"
-			ReactionGrid.ColAlignment(0) = 4
+			ReactionGrid.ColAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			For j = 1 To intOutNofRuns
 				ReactionGrid.TextMatrix(0, 2 * j - 1) = "Analysis " & CStr(j)
 				ReactionGrid.TextMatrix(1, 2 * j - 1) = "Outside"
 				ReactionGrid.TextMatrix(1, 2 * j) = "Inside"
-				ReactionGrid.ColAlignment(2 * j - 1) = 4
-				ReactionGrid.ColAlignment(2 * j) = 4
+				ReactionGrid.ColAlignment(2 * j - 1) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
+				ReactionGrid.ColAlignment(2 * j) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 			Next 
 			ReactionGrid.FixedRows = 2
 			For i = 1 To intNofSupport

@@ -33,11 +33,11 @@ Friend Class frmRotations
 		RotationGrid.Cols = 1 + intOutNofRuns
 		RotationGrid.Rows = intCsec + 1
 		RotationGrid.set_TextMatrix(0, 0, "Location (ft)")
-		RotationGrid.set_ColAlignment(0, 4)
+		RotationGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		
 		For counter = 1 To intOutNofRuns
 			RotationGrid.set_TextMatrix(0, counter, "Analysis " & CStr(counter))
-			RotationGrid.set_ColAlignment(counter, 4)
+			RotationGrid.set_ColAlignment(counter, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next counter
 		
 		If intOutNofRuns > 0 And intCsec > 0 Then
@@ -70,11 +70,11 @@ Friend Class frmRotations
 		RotationGrid.Cols = 1 + intOutNofRuns
 		RotationGrid.Rows = intCsec + 1
 		RotationGrid.set_TextMatrix(0, 0, "Location (ft)")
-		RotationGrid.set_ColAlignment(0, 4)
+		RotationGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		
 		For counter = 1 To intOutNofRuns
 			RotationGrid.set_TextMatrix(0, counter, "After Aly " & CStr(counter))
-			RotationGrid.set_ColAlignment(counter, 4)
+			RotationGrid.set_ColAlignment(counter, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next counter
 		
 		If intOutNofRuns > 0 And intCsec > 0 Then
@@ -98,7 +98,7 @@ Friend Class frmRotations
 		With frmGraph1.DefInstance.MSChart1
 			' Each run is one chart column and each cross-section one row, matching the grid
 			' layout.
-			.chartType = 3 : .ColumnCount = intOutNofRuns : .RowCount = intCsec
+			.chartType = MSChart20Lib.VtChChartType.VtChChartType2dLine : .ColumnCount = intOutNofRuns : .RowCount = intCsec
 			.Title._Text = "Incremental Rotations"
 			.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).AxisTitle.Text = "Location (ft)"
 			.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdY).AxisTitle.Text = "Rotation (rad)"
@@ -136,7 +136,7 @@ Friend Class frmRotations
 		Dim counter As Short
 		
 		With frmGraph1.DefInstance.MSChart1
-			.chartType = 3 : .ColumnCount = intOutNofRuns : .RowCount = intCsec
+			.chartType = MSChart20Lib.VtChChartType.VtChChartType2dLine : .ColumnCount = intOutNofRuns : .RowCount = intCsec
 			If blnBuckle = False Then
 				.Title._Text = "Total Rotations"
 			ElseIf blnBuckle = True Then 

@@ -95,10 +95,10 @@ Friend Class frmStress
 		StressGrid.Rows = intCsec
 
 		StressGrid.set_TextMatrix(0, 0, "Location (ft)")
-		StressGrid.set_ColAlignment(0, 4)
+		StressGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		For i = 1 To intOutNofRuns
 			StressGrid.set_TextMatrix(0, i, "Analysis " & CStr(i))
-			StressGrid.set_ColAlignment(i, 4)
+			StressGrid.set_ColAlignment(i, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		Next
 
 		For row = 1 To intCsec - 1

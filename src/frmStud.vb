@@ -85,10 +85,10 @@ Friend Class frmStud
 		StudGrid.set_TextMatrix(0, 1, "Length (ft)")
 		StudGrid.set_TextMatrix(0, 2, "Spacing (in)")
 		StudGrid.set_TextMatrix(0, 3, "No per Flange")
-		StudGrid.set_ColAlignment(0, 4)
-		StudGrid.set_ColAlignment(1, 4)
-		StudGrid.set_ColAlignment(2, 4)
-		StudGrid.set_ColAlignment(3, 4)
+		StudGrid.set_ColAlignment(0, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		StudGrid.set_ColAlignment(1, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		StudGrid.set_ColAlignment(2, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
+		StudGrid.set_ColAlignment(3, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter)
 		StudGrid.set_ColWidth(3, 1095)
 		' The form is shown first because Focus only works on a visible control.
 		Me.Show()
@@ -170,7 +170,7 @@ Friend Class frmStud
 		For intStudNo = 1 To intStudFrm
 			If StudGrid.get_TextMatrix(intStudNo, 1) = vbNullString Then
 				strError = "Missing length entry for Stud Property " & VB6.Format(intStudNo)
-				MsgBox(strError, 16, "Missing Input")
+				MsgBox(strError, MsgBoxStyle.Critical, "Missing Input")
 				Exit Sub
 			End If
 		Next intStudNo
@@ -179,7 +179,7 @@ Friend Class frmStud
 		For intStudNo = 1 To intStudFrm
 			If StudGrid.get_TextMatrix(intStudNo, 2) = vbNullString Then
 				strError = "Missing spacing entry for Stud Property " & VB6.Format(intStudNo)
-				MsgBox(strError, 16, "Missing Input")
+				MsgBox(strError, MsgBoxStyle.Critical, "Missing Input")
 				Exit Sub
 			End If
 		Next intStudNo
@@ -188,7 +188,7 @@ Friend Class frmStud
 		For intStudNo = 1 To intStudFrm
 			If StudGrid.get_TextMatrix(intStudNo, 3) = vbNullString Then
 				strError = "Missing stud per flange entry for Stud Property " & VB6.Format(intStudNo)
-				MsgBox(strError, 16, "Missing Input")
+				MsgBox(strError, MsgBoxStyle.Critical, "Missing Input")
 				Exit Sub
 			End If
 		Next intStudNo
@@ -198,7 +198,7 @@ Friend Class frmStud
 		For intStudNo = 1 To intStudFrm
 			If IsNumeric(StudGrid.get_TextMatrix(intStudNo, 1)) = False Then
 				strError = "Please enter a real number for the length of Stud Property " & VB6.Format(intStudNo)
-				MsgBox(strError, 16, "Invalid Input")
+				MsgBox(strError, MsgBoxStyle.Critical, "Invalid Input")
 				Exit Sub
 			End If
 		Next intStudNo
@@ -212,7 +212,7 @@ Friend Class frmStud
 		' 100 ft bridge, 99.95 passes and 99.85 is rejected.
 		If dblTotLen < dblLgbr - 0.1 Or dblTotLen > dblLgbr + 0.1 Then
 			strError = "The sum of the length entries is not equal to the bridge length"
-			MsgBox(strError, 16, "Invalid Input")
+			MsgBox(strError, MsgBoxStyle.Critical, "Invalid Input")
 			Exit Sub
 		End If
 		

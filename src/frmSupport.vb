@@ -50,9 +50,9 @@ Friend Class frmSupport
         End If
         SupportGrid.TextMatrix(0, 0) = "Support No."
         SupportGrid.TextMatrix(0, 1) = "Location (ft)"
-        SupportGrid.ColAlignment(0) = 4
+        SupportGrid.ColAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
         'to center numbers
-        SupportGrid.ColAlignment(1) = 4
+        SupportGrid.ColAlignment(1) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
         Me.Show()
         ' An empty list starts with two blank rows. FixedRows is 0 until a data row exists,
         ' because a fixed row needs at least one more row below it.

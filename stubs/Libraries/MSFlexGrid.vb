@@ -285,7 +285,7 @@ Namespace AxMSFlexGridLib
         End Function
 
         Private Function VisibleRows() As Integer
-            Return Math.Max(1, CInt(PixelsY(ClientSize.Height) \ RowHeight) - mFixedRows)
+            Return Math.Max(1, PixelsY(ClientSize.Height) \ RowHeight - mFixedRows)
         End Function
 
         Private Sub Changed()
@@ -349,9 +349,9 @@ Namespace AxMSFlexGridLib
                     e.Graphics.DrawRectangle(Pens.Gray, box)
                     Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine
                     Select Case ColAligns(c)
-                        Case 3, 4, 5
+                        Case MSFlexGridLib.AlignmentSettings.flexAlignCenterTop, MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter, MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
                             flags = flags Or TextFormatFlags.HorizontalCenter
-                        Case 6, 7, 8
+                        Case MSFlexGridLib.AlignmentSettings.flexAlignRightTop, MSFlexGridLib.AlignmentSettings.flexAlignRightCenter, MSFlexGridLib.AlignmentSettings.flexAlignRightBottom
                             flags = flags Or TextFormatFlags.Right
                     End Select
                     TextRenderer.DrawText(e.Graphics, Cells(r)(c), Font, box, ForeColor, flags)
