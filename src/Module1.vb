@@ -111,7 +111,7 @@ Module Module1
     Public sngIncExtBrcF(,,) As Single
     Public sngTotExtBrcF(,,) As Single
 
-    Public sngEigenVecs(,) As Single
+    Public sngEigenVals(,) As Single
     Public sngBuckledShape(,,,,) As Single
 
     ''' <summary>
@@ -212,7 +212,7 @@ Module Module1
         sngTotIntBrcF = Nothing
         sngIncExtBrcF = Nothing
         sngTotExtBrcF = Nothing
-        sngEigenVecs = Nothing
+        sngEigenVals = Nothing
         sngBuckledShape = Nothing
 
     End Sub
@@ -2169,7 +2169,7 @@ ReadFailed:
     End Sub
 
     ''' <summary>
-    ''' For each run: "run N", then, for each mode, one value into sngEigenVecs followed, for each
+    ''' For each run: "run N", then, for each mode, one value into sngEigenVals followed, for each
     ''' cross section, by a discarded integer and 33 points of 2 values. Only the run number is
     ''' checked, so the file must match intNofEigvecs and intCsec exactly.
     ''' </summary>
@@ -2177,7 +2177,7 @@ ReadFailed:
 
         Dim a, b, c, d, e, f As Short
         Dim StrA As String
-        ReDim sngEigenVecs(intOutNofRuns, intNofEigvecs) : ReDim sngBuckledShape(intOutNofRuns, intNofEigvecs, intCsec, 33, 2)
+        ReDim sngEigenVals(intOutNofRuns, intNofEigvecs) : ReDim sngBuckledShape(intOutNofRuns, intNofEigvecs, intCsec, 33, 2)
 
 
 
@@ -2191,7 +2191,7 @@ ReadFailed:
                 Exit Sub
             End If
             For c = 1 To intNofEigvecs
-                Input(20, sngEigenVecs(a, c))
+                Input(20, sngEigenVals(a, c))
                 For d = 1 To intCsec
                     Input(20, b)
                     For e = 1 To 33
@@ -2214,7 +2214,7 @@ ReadFailed:
 
         Dim a, b, c, d, e, f As Short
         Dim StrA As String
-        ReDim sngEigenVecs(intOutNofRuns, intNofEigvecs) : ReDim sngBuckledShape(intOutNofRuns, intNofEigvecs, intCsec, 66, 2)
+        ReDim sngEigenVals(intOutNofRuns, intNofEigvecs) : ReDim sngBuckledShape(intOutNofRuns, intNofEigvecs, intCsec, 66, 2)
 
 
         Dim strNewPath As String = System.AppDomain.CurrentDomain.BaseDirectory
@@ -2227,7 +2227,7 @@ ReadFailed:
                 Exit Sub
             End If
             For c = 1 To intNofEigvecs
-                Input(20, sngEigenVecs(a, c))
+                Input(20, sngEigenVals(a, c))
                 For d = 1 To intCsec
                     Input(20, b)
                     For e = 1 To 2 * 33

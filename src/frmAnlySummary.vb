@@ -30,7 +30,6 @@ Friend Class frmAnlySummary
 	Private sngNegExtF(,,) As Single
 	Private sngPosExtS(,,) As Single
 	Private sngNegExtS(,,) As Single
-	Private sngEigen(,,) As Single
 	''' <summary>
 	''' s is a row offset shared by the label and value passes. It is recomputed before each bracing
 	''' block, and the label and value passes must apply the same shifts.
@@ -349,7 +348,7 @@ Friend Class frmAnlySummary
 				ExtBrcForces()
 				SummaryGrid.Rows = SummaryGrid.Rows + 5
 			End If
-			' The buckled shape has to be read before the eigenvalue rows below use sngEigenVecs.
+			' The buckled shape has to be read before the eigenvalue rows below use sngEigenVals.
 			If intNgird = 1 Then
 				ReadBuckledShape1()
 			ElseIf intNgird = 2 Then 
@@ -510,18 +509,18 @@ Friend Class frmAnlySummary
 					s = s + 5
 				End If
 				' Eigenvalues go into the value column only. Their location column stays empty.
-				SummaryGrid.set_TextMatrix(31 - s, 3 * m - 2, CStr(sngEigenVecs(m, 1)))
+				SummaryGrid.set_TextMatrix(31 - s, 3 * m - 2, CStr(sngEigenVals(m, 1)))
 				If intNofEigvecs > 1 Then
-					SummaryGrid.set_TextMatrix(32 - s, 3 * m - 2, CStr(sngEigenVecs(m, 2)))
+					SummaryGrid.set_TextMatrix(32 - s, 3 * m - 2, CStr(sngEigenVals(m, 2)))
 				End If
 				If intNofEigvecs > 2 Then
-					SummaryGrid.set_TextMatrix(33 - s, 3 * m - 2, CStr(sngEigenVecs(m, 3)))
+					SummaryGrid.set_TextMatrix(33 - s, 3 * m - 2, CStr(sngEigenVals(m, 3)))
 				End If
 				If intNofEigvecs > 3 Then
-					SummaryGrid.set_TextMatrix(34 - s, 3 * m - 2, CStr(sngEigenVecs(m, 4)))
+					SummaryGrid.set_TextMatrix(34 - s, 3 * m - 2, CStr(sngEigenVals(m, 4)))
 				End If
 				If intNofEigvecs > 4 Then
-					SummaryGrid.set_TextMatrix(35 - s, 3 * m - 2, CStr(sngEigenVecs(m, 5)))
+					SummaryGrid.set_TextMatrix(35 - s, 3 * m - 2, CStr(sngEigenVals(m, 5)))
 				End If
 			Next m
 		End If

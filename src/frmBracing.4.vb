@@ -1,8 +1,6 @@
 Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class frmBracing
 	Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
-#End Region 
 	
 	
 	''' <summary>

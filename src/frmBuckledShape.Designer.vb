@@ -9,7 +9,7 @@ Partial Class frmBuckledShape
         Me.lstEigenvalue = New System.Windows.Forms.ListBox()
         Me.lstLocation = New System.Windows.Forms.ListBox()
         Me.lblAnalysis = New System.Windows.Forms.Label()
-        Me.lblSecpt = New System.Windows.Forms.Label()
+        Me.lblEigenvalue = New System.Windows.Forms.Label()
         Me.lblLocation = New System.Windows.Forms.Label()
         Me.lblBuckle = New System.Windows.Forms.Label()
         Me.SuspendLayout()
@@ -66,18 +66,18 @@ Partial Class frmBuckledShape
         Me.lblAnalysis.TabIndex = 15
         Me.lblAnalysis.Text = "Analysis Number"
         '
-        'lblSecpt
+        'lblEigenvalue
         '
-        Me.lblSecpt.BackColor = System.Drawing.SystemColors.Control
-        Me.lblSecpt.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblSecpt.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblSecpt.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblSecpt.Location = New System.Drawing.Point(282, 552)
-        Me.lblSecpt.Name = "lblSecpt"
-        Me.lblSecpt.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblSecpt.Size = New System.Drawing.Size(136, 25)
-        Me.lblSecpt.TabIndex = 17
-        Me.lblSecpt.Text = "Eigenvalue"
+        Me.lblEigenvalue.BackColor = System.Drawing.SystemColors.Control
+        Me.lblEigenvalue.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblEigenvalue.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblEigenvalue.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblEigenvalue.Location = New System.Drawing.Point(282, 552)
+        Me.lblEigenvalue.Name = "lblEigenvalue"
+        Me.lblEigenvalue.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblEigenvalue.Size = New System.Drawing.Size(136, 25)
+        Me.lblEigenvalue.TabIndex = 17
+        Me.lblEigenvalue.Text = "Eigenvalue"
         '
         'lblLocation
         '
@@ -112,7 +112,7 @@ Partial Class frmBuckledShape
         Me.ClientSize = New System.Drawing.Size(794, 639)
         Me.Controls.Add(Me.lblBuckle)
         Me.Controls.Add(Me.lblLocation)
-        Me.Controls.Add(Me.lblSecpt)
+        Me.Controls.Add(Me.lblEigenvalue)
         Me.Controls.Add(Me.lblAnalysis)
         Me.Controls.Add(Me.lstLocation)
         Me.Controls.Add(Me.lstEigenvalue)
@@ -147,7 +147,7 @@ Partial Class frmBuckledShape
     Friend WithEvents lstEigenvalue As System.Windows.Forms.ListBox
     Friend WithEvents lstLocation As System.Windows.Forms.ListBox
     Public WithEvents lblAnalysis As System.Windows.Forms.Label
-    Public WithEvents lblSecpt As System.Windows.Forms.Label
+    Public WithEvents lblEigenvalue As System.Windows.Forms.Label
     Public WithEvents lblLocation As System.Windows.Forms.Label
     Public WithEvents lblBuckle As System.Windows.Forms.Label
 #End Region

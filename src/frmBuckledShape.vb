@@ -88,7 +88,7 @@ Friend Class frmBuckledShape
         For EigenvalInit = 1 To intNofEigvecs
             ' Items show eigenvalues of analysis 1, not mode numbers. The plot takes the mode from
             ' the item's position.
-            lstEigenvalue.Items.Add(CStr(sngEigenVecs(1, EigenvalInit)))
+            lstEigenvalue.Items.Add(CStr(sngEigenVals(1, EigenvalInit)))
         Next
         lstEigenvalue.SetSelected(0, True)
 
@@ -110,25 +110,15 @@ Friend Class frmBuckledShape
     Private Sub frmBuckledShape_Paint(ByVal Sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim scrnwidth As Single
         Dim scrnheight As Single
-        Dim modNAnalysis As Short
-        Dim EigNumber As Single
-        Dim LocNumber As Short
-        Dim mybrush As New SolidBrush(Color.Black)
-        Dim myfont As New Font("Arial", 8)
 
         scrnwidth = frmBuckledShape.DefInstance.ClientRectangle.Width
         scrnheight = frmBuckledShape.DefInstance.ClientRectangle.Height
-        modNAnalysis = CType(lstAnalysis.Text, Short)
-        EigNumber = CType(lstEigenvalue.Text, Single)
-        LocNumber = CType(lstLocation.Text, Short)
         'plot buckled shape
         If intNgird = 1 Then
             PlotBuckledShape1(scrnwidth, scrnheight)
         ElseIf intNgird = 2 Then
             PlotBuckledShape2(scrnwidth, scrnheight)
         End If
-        mybrush.Dispose()
-        myfont.Dispose()
     End Sub
     Private Sub frmBuckledShape_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
     End Sub
@@ -137,13 +127,13 @@ Friend Class frmBuckledShape
     End Sub
     ''' <summary>
     ''' Eigenvalues differ per analysis, so the mode list is rebuilt from row SelectedIndex + 1 of
-    ''' sngEigenVecs.
+    ''' sngEigenVals.
     ''' </summary>
     Private Sub lstAnalysis_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstAnalysis.SelectedIndexChanged
         Dim EigenvalInit As Short
         lstEigenvalue.Items.Clear()
         For EigenvalInit = 1 To intNofEigvecs
-            lstEigenvalue.Items.Add(CStr(sngEigenVecs(lstAnalysis.SelectedIndex + 1, EigenvalInit)))
+            lstEigenvalue.Items.Add(CStr(sngEigenVals(lstAnalysis.SelectedIndex + 1, EigenvalInit)))
         Next
         ' Clearing the list drops the selection, so the first mode is reselected before
         ' repainting.

@@ -85,7 +85,6 @@ Partial Friend Class frmGeometry
 
 	Private Sub frmGeometry_Paint(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
-		Dim b As New Drawing.SolidBrush(Drawing.Color.White)
 		Dim w As Single
 		Dim h As Single
 
@@ -97,7 +96,6 @@ Partial Friend Class frmGeometry
 		' With no girder count chosen nothing is drawn.
 		If optOneGirder.Checked Then Call PlotCsection1(w, h)
 		If optTwoGirder.Checked Then Call PlotCsection2(w, h)
-		b.Dispose()
 
 	End Sub
 

@@ -188,7 +188,7 @@ Friend Class frmInternalBrace
 	Private Sub cmdPlotIncFor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPlotIncFor.Click
 
 
-		Dim I, RowCount, ColCount, Member As Short
+		Dim I, intIndex, intRun, Member As Short
 
 		'read in member #
 		'changes 1/3/97
@@ -227,15 +227,15 @@ Friend Class frmInternalBrace
 
 
 
-			For ColCount = 1 To intOutNofRuns
-				For RowCount = 1 To intOutNofIntBrc
+			For intRun = 1 To intOutNofRuns
+				For intIndex = 1 To intOutNofIntBrc
 					' Data writes to the current cell, so Column and Row must be set first. Each
 					' bar group is a brace, with one bar per run.
-					.Column = ColCount
-					.Row = RowCount
-					.Data = sngIncIntBrcF(ColCount, RowCount, Member)
-				Next RowCount
-			Next ColCount
+					.Column = intRun
+					.Row = intIndex
+					.Data = sngIncIntBrcF(intRun, intIndex, Member)
+				Next intIndex
+			Next intRun
 
 		End With
 
@@ -250,7 +250,7 @@ Friend Class frmInternalBrace
 	Private Sub cmdPlotTotFor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPlotTotFor.Click
 
 
-		Dim I, RowCount, ColCount, Member As Short
+		Dim I, intIndex, intRun, Member As Short
 
 		'read in member #
 		'changes 1/3/97
@@ -291,13 +291,13 @@ Friend Class frmInternalBrace
 
 
 
-			For ColCount = 1 To intOutNofRuns
-				For RowCount = 1 To intOutNofIntBrc
-					.Column = ColCount
-					.Row = RowCount
-					.Data = sngTotIntBrcF(ColCount, RowCount, Member)
-				Next RowCount
-			Next ColCount
+			For intRun = 1 To intOutNofRuns
+				For intIndex = 1 To intOutNofIntBrc
+					.Column = intRun
+					.Row = intIndex
+					.Data = sngTotIntBrcF(intRun, intIndex, Member)
+				Next intIndex
+			Next intRun
 
 		End With
 

@@ -9,9 +9,8 @@ Partial Friend Class frmMain
         Dim sngTempArrayTension, sngTempArrayComp, sngTempArrayUStress, sngTempArrayCStress As Single(,,)
         Dim sngTempArrayTensionB, sngTempArrayCompB, sngTempArrayUStressB, sngTempArrayCStressB As Single(,,)
         Dim sngTempArrayTensionE, sngTempArrayCompE, sngTempArrayUStressE, sngTempArrayCStressE As Single(,,)
-        Dim sngTempArray1G1, sngTempArray2G1, sngTempArray3G1 As Single(,,)
+        Dim sngTempArrayPosNStr, sngTempArrayNegNStr, sngTempArrayShrStr As Single(,,)
         Dim xlsbook As Microsoft.Office.Interop.Excel.Workbook
-        Dim xlsbooks As Microsoft.Office.Interop.Excel.Workbooks
         Dim xlsapp As Microsoft.Office.Interop.Excel.Application
         Dim xlssheet1, xlssheet2, xlssheet3, xlssheet4, xlssheet5, _
         xlssheet6, xlssheet7, xlssheet8, xlssheet9 As Microsoft.Office.Interop.Excel.Worksheet
@@ -62,8 +61,7 @@ Partial Friend Class frmMain
         ' This must be set before Workbooks.Add. The new workbook then has exactly the sheets that
         ' the Worksheets(n) calls below index, and no blank ones are left over.
         xlsapp.SheetsInNewWorkbook = intNofSheets
-        xlsbooks = xlsapp.Workbooks
-        xlsbook = xlsbooks.Add
+        xlsbook = xlsapp.Workbooks.Add
 
         ' 1. Deflections
         xlssheet1 = xlsbook.Worksheets(1)
@@ -425,17 +423,16 @@ Partial Friend Class frmMain
         xlssheet9.Cells.HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
         xlssheet9.Columns(1).HorizontalAlignment = Excel.XlHAlign.xlHAlignLeft
         ' Layout is (run, 1 = value / 2 = location, 1 = incremental / 2 = total). Index 0 in each
-        ' dimension is never used. sngTempArray holds the upward (largest positive) deflection and
-        ' sngTempArray1 the downward (most negative) one.
-        Dim sngTempArray(intOutNofRuns, 2, 2), sngTempArray1(intOutNofRuns, 2, 2) As Single
+        ' dimension is never used.
+        Dim sngTempArrayUpDeflect(intOutNofRuns, 2, 2), sngTempArrayDownDeflect(intOutNofRuns, 2, 2) As Single
 
         ' Deflection
         'Incremental
         For i = 1 To intNofRuns
             For j = 1 To 2
                 For k = 1 To 2
-                    sngTempArray(i, j, k) = 0
-                    sngTempArray1(i, j, k) = 0
+                    sngTempArrayUpDeflect(i, j, k) = 0
+                    sngTempArrayDownDeflect(i, j, k) = 0
                 Next
             Next
         Next
@@ -443,39 +440,39 @@ Partial Friend Class frmMain
         ' for example an upward deflection when every deflection is downward.
         For i = 1 To intOutNofRuns
             For j = 1 To intCsec
-                If sngIncDeflect(i, j) > sngTempArray(i, 1, 1) Then
-                    sngTempArray(i, 1, 1) = sngIncDeflect(i, j)
+                If sngIncDeflect(i, j) > sngTempArrayUpDeflect(i, 1, 1) Then
+                    sngTempArrayUpDeflect(i, 1, 1) = sngIncDeflect(i, j)
                     ' Cross-section j lies at 2*(j-1) ft, the same spacing used for the Location
                     ' column on the data sheets. j = 6 gives 10 ft.
-                    sngTempArray(i, 2, 1) = (j - 1) * 2
+                    sngTempArrayUpDeflect(i, 2, 1) = (j - 1) * 2
                 End If
-                If sngIncDeflect(i, j) < sngTempArray1(i, 1, 1) Then
-                    sngTempArray1(i, 1, 1) = sngIncDeflect(i, j)
-                    sngTempArray1(i, 2, 1) = (j - 1) * 2
+                If sngIncDeflect(i, j) < sngTempArrayDownDeflect(i, 1, 1) Then
+                    sngTempArrayDownDeflect(i, 1, 1) = sngIncDeflect(i, j)
+                    sngTempArrayDownDeflect(i, 2, 1) = (j - 1) * 2
                 End If
             Next
         Next
         'Total
         For i = 1 To intOutNofRuns
             For j = 1 To intCsec
-                If sngTotDeflect(i, j) > sngTempArray(i, 1, 2) Then
-                    sngTempArray(i, 1, 2) = sngTotDeflect(i, j)
-                    sngTempArray(i, 2, 2) = (j - 1) * 2
+                If sngTotDeflect(i, j) > sngTempArrayUpDeflect(i, 1, 2) Then
+                    sngTempArrayUpDeflect(i, 1, 2) = sngTotDeflect(i, j)
+                    sngTempArrayUpDeflect(i, 2, 2) = (j - 1) * 2
                 End If
-                If sngTotDeflect(i, j) < sngTempArray1(i, 1, 2) Then
-                    sngTempArray1(i, 1, 2) = sngTotDeflect(i, j)
-                    sngTempArray1(i, 2, 2) = (j - 1) * 2
+                If sngTotDeflect(i, j) < sngTempArrayDownDeflect(i, 1, 2) Then
+                    sngTempArrayDownDeflect(i, 1, 2) = sngTotDeflect(i, j)
+                    sngTempArrayDownDeflect(i, 2, 2) = (j - 1) * 2
                 End If
             Next
         Next
 
         ' Rotation
         'Incremental
-        Dim sngTempArray2(intOutNofRuns, 2, 2) As Single
+        Dim sngTempArrayRotation(intOutNofRuns, 2, 2) As Single
         For i = 1 To intNofRuns
             For j = 1 To 2
                 For k = 1 To 2
-                    sngTempArray2(i, j, k) = 0
+                    sngTempArrayRotation(i, j, k) = 0
                 Next
             Next
         Next
@@ -484,18 +481,18 @@ Partial Friend Class frmMain
                 ' Rotation, shear and torque are ranked by absolute value, so the summary shows a
                 ' magnitude with no sign. Moment is kept signed and split into positive and
                 ' negative extremes.
-                If Math.Abs(sngIncRotation(i, j)) > sngTempArray2(i, 1, 1) Then
-                    sngTempArray2(i, 1, 1) = Math.Abs(sngIncRotation(i, j))
-                    sngTempArray2(i, 2, 1) = (j - 1) * 2
+                If Math.Abs(sngIncRotation(i, j)) > sngTempArrayRotation(i, 1, 1) Then
+                    sngTempArrayRotation(i, 1, 1) = Math.Abs(sngIncRotation(i, j))
+                    sngTempArrayRotation(i, 2, 1) = (j - 1) * 2
                 End If
             Next
         Next
         'Total
         For i = 1 To intOutNofRuns
             For j = 1 To intCsec
-                If Math.Abs(sngTotRotation(i, j)) > sngTempArray2(i, 1, 2) Then
-                    sngTempArray2(i, 1, 2) = Math.Abs(sngTotRotation(i, j))
-                    sngTempArray2(i, 2, 2) = (j - 1) * 2
+                If Math.Abs(sngTotRotation(i, j)) > sngTempArrayRotation(i, 1, 2) Then
+                    sngTempArrayRotation(i, 1, 2) = Math.Abs(sngTotRotation(i, j))
+                    sngTempArrayRotation(i, 2, 2) = (j - 1) * 2
                 End If
             Next
         Next
@@ -555,15 +552,15 @@ Partial Friend Class frmMain
         ' Stress
         If intGirderNum = 1 Then
             'Incremental
-            ReDim sngTempArray1G1(intOutNofRuns, 2, 2)
-            ReDim sngTempArray2G1(intOutNofRuns, 2, 2)
-            ReDim sngTempArray3G1(intOutNofRuns, 2, 2)
+            ReDim sngTempArrayPosNStr(intOutNofRuns, 2, 2)
+            ReDim sngTempArrayNegNStr(intOutNofRuns, 2, 2)
+            ReDim sngTempArrayShrStr(intOutNofRuns, 2, 2)
             For i = 1 To intNofRuns
                 For j = 1 To 2
                     For k = 1 To 2
-                        sngTempArray1G1(i, j, k) = 0
-                        sngTempArray2G1(i, j, k) = 0
-                        sngTempArray3G1(i, j, k) = 0
+                        sngTempArrayPosNStr(i, j, k) = 0
+                        sngTempArrayNegNStr(i, j, k) = 0
+                        sngTempArrayShrStr(i, j, k) = 0
                     Next
                 Next
             Next
@@ -574,19 +571,19 @@ Partial Friend Class frmMain
                     For k = 1 To 26
                         ' The extremes are taken over all section points k. The location records
                         ' only the longitudinal position, not which point governed.
-                        If sngIncStress(1, i, j, k) > sngTempArray1G1(i, 1, 1) Then
-                            sngTempArray1G1(i, 1, 1) = sngIncStress(1, i, j, k)
-                            sngTempArray1G1(i, 2, 1) = j * 2 - 1
+                        If sngIncStress(1, i, j, k) > sngTempArrayPosNStr(i, 1, 1) Then
+                            sngTempArrayPosNStr(i, 1, 1) = sngIncStress(1, i, j, k)
+                            sngTempArrayPosNStr(i, 2, 1) = j * 2 - 1
                         End If
-                        If sngIncStress(1, i, j, k) < sngTempArray2G1(i, 1, 1) Then
-                            sngTempArray2G1(i, 1, 1) = sngIncStress(1, i, j, k)
-                            sngTempArray2G1(i, 2, 1) = j * 2 - 1
+                        If sngIncStress(1, i, j, k) < sngTempArrayNegNStr(i, 1, 1) Then
+                            sngTempArrayNegNStr(i, 1, 1) = sngIncStress(1, i, j, k)
+                            sngTempArrayNegNStr(i, 2, 1) = j * 2 - 1
                         End If
                         ' Index 1 of the first dimension holds normal stresses and index 2 holds
                         ' shear stresses. Shear is ranked by magnitude only.
-                        If Math.Abs(sngIncStress(2, i, j, k)) > sngTempArray3G1(i, 1, 1) Then
-                            sngTempArray3G1(i, 1, 1) = Math.Abs(sngIncStress(2, i, j, k))
-                            sngTempArray3G1(i, 2, 1) = j * 2 - 1
+                        If Math.Abs(sngIncStress(2, i, j, k)) > sngTempArrayShrStr(i, 1, 1) Then
+                            sngTempArrayShrStr(i, 1, 1) = Math.Abs(sngIncStress(2, i, j, k))
+                            sngTempArrayShrStr(i, 2, 1) = j * 2 - 1
                         End If
 
 
@@ -598,17 +595,17 @@ Partial Friend Class frmMain
             For i = 1 To intOutNofRuns
                 For j = 1 To intCsec - 1
                     For k = 1 To 26
-                        If sngTotStress(1, i, j, k) > sngTempArray1G1(i, 1, 2) Then
-                            sngTempArray1G1(i, 1, 2) = sngTotStress(1, i, j, k)
-                            sngTempArray1G1(i, 2, 2) = j * 2 - 1
+                        If sngTotStress(1, i, j, k) > sngTempArrayPosNStr(i, 1, 2) Then
+                            sngTempArrayPosNStr(i, 1, 2) = sngTotStress(1, i, j, k)
+                            sngTempArrayPosNStr(i, 2, 2) = j * 2 - 1
                         End If
-                        If sngTotStress(1, i, j, k) < sngTempArray2G1(i, 1, 2) Then
-                            sngTempArray2G1(i, 1, 2) = sngTotStress(1, i, j, k)
-                            sngTempArray2G1(i, 2, 2) = j * 2 - 1
+                        If sngTotStress(1, i, j, k) < sngTempArrayNegNStr(i, 1, 2) Then
+                            sngTempArrayNegNStr(i, 1, 2) = sngTotStress(1, i, j, k)
+                            sngTempArrayNegNStr(i, 2, 2) = j * 2 - 1
                         End If
-                        If Math.Abs(sngTotStress(2, i, j, k)) > sngTempArray3G1(i, 1, 2) Then
-                            sngTempArray3G1(i, 1, 2) = Math.Abs(sngTotStress(2, i, j, k))
-                            sngTempArray3G1(i, 2, 2) = j * 2 - 1
+                        If Math.Abs(sngTotStress(2, i, j, k)) > sngTempArrayShrStr(i, 1, 2) Then
+                            sngTempArrayShrStr(i, 1, 2) = Math.Abs(sngTotStress(2, i, j, k))
+                            sngTempArrayShrStr(i, 2, 2) = j * 2 - 1
                         End If
 
                     Next
@@ -617,15 +614,15 @@ Partial Friend Class frmMain
 
         ElseIf intGirderNum = 2 Then
             'Incremental
-            ReDim sngTempArray1G1(intOutNofRuns, 2, 2)
-            ReDim sngTempArray2G1(intOutNofRuns, 2, 2)
-            ReDim sngTempArray3G1(intOutNofRuns, 2, 2)
+            ReDim sngTempArrayPosNStr(intOutNofRuns, 2, 2)
+            ReDim sngTempArrayNegNStr(intOutNofRuns, 2, 2)
+            ReDim sngTempArrayShrStr(intOutNofRuns, 2, 2)
             For i = 1 To intNofRuns
                 For j = 1 To 2
                     For k = 1 To 2
-                        sngTempArray1G1(i, j, k) = 0
-                        sngTempArray2G1(i, j, k) = 0
-                        sngTempArray3G1(i, j, k) = 0
+                        sngTempArrayPosNStr(i, j, k) = 0
+                        sngTempArrayNegNStr(i, j, k) = 0
+                        sngTempArrayShrStr(i, j, k) = 0
                     Next
                 Next
             Next
@@ -634,17 +631,17 @@ Partial Friend Class frmMain
                     ' Two girders give 52 section points per cross-section, twice the 26 used for
                     ' one girder.
                     For k = 1 To 52
-                        If sngIncStress(1, i, j, k) > sngTempArray1G1(i, 1, 1) Then
-                            sngTempArray1G1(i, 1, 1) = sngIncStress(1, i, j, k)
-                            sngTempArray1G1(i, 2, 1) = j * 2 - 1
+                        If sngIncStress(1, i, j, k) > sngTempArrayPosNStr(i, 1, 1) Then
+                            sngTempArrayPosNStr(i, 1, 1) = sngIncStress(1, i, j, k)
+                            sngTempArrayPosNStr(i, 2, 1) = j * 2 - 1
                         End If
-                        If sngIncStress(1, i, j, k) < sngTempArray2G1(i, 1, 1) Then
-                            sngTempArray2G1(i, 1, 1) = sngIncStress(1, i, j, k)
-                            sngTempArray2G1(i, 2, 1) = j * 2 - 1
+                        If sngIncStress(1, i, j, k) < sngTempArrayNegNStr(i, 1, 1) Then
+                            sngTempArrayNegNStr(i, 1, 1) = sngIncStress(1, i, j, k)
+                            sngTempArrayNegNStr(i, 2, 1) = j * 2 - 1
                         End If
-                        If Math.Abs(sngIncStress(2, i, j, k)) > sngTempArray3G1(i, 1, 1) Then
-                            sngTempArray3G1(i, 1, 1) = Math.Abs(sngIncStress(2, i, j, k))
-                            sngTempArray3G1(i, 2, 1) = j * 2 - 1
+                        If Math.Abs(sngIncStress(2, i, j, k)) > sngTempArrayShrStr(i, 1, 1) Then
+                            sngTempArrayShrStr(i, 1, 1) = Math.Abs(sngIncStress(2, i, j, k))
+                            sngTempArrayShrStr(i, 2, 1) = j * 2 - 1
                         End If
 
 
@@ -656,17 +653,17 @@ Partial Friend Class frmMain
             For i = 1 To intOutNofRuns
                 For j = 1 To intCsec - 1
                     For k = 1 To 52
-                        If sngTotStress(1, i, j, k) > sngTempArray1G1(i, 1, 2) Then
-                            sngTempArray1G1(i, 1, 2) = sngTotStress(1, i, j, k)
-                            sngTempArray1G1(i, 2, 2) = j * 2 - 1
+                        If sngTotStress(1, i, j, k) > sngTempArrayPosNStr(i, 1, 2) Then
+                            sngTempArrayPosNStr(i, 1, 2) = sngTotStress(1, i, j, k)
+                            sngTempArrayPosNStr(i, 2, 2) = j * 2 - 1
                         End If
-                        If sngTotStress(1, i, j, k) < sngTempArray2G1(i, 1, 2) Then
-                            sngTempArray2G1(i, 1, 2) = sngTotStress(1, i, j, k)
-                            sngTempArray2G1(i, 2, 2) = j * 2 - 1
+                        If sngTotStress(1, i, j, k) < sngTempArrayNegNStr(i, 1, 2) Then
+                            sngTempArrayNegNStr(i, 1, 2) = sngTotStress(1, i, j, k)
+                            sngTempArrayNegNStr(i, 2, 2) = j * 2 - 1
                         End If
-                        If Math.Abs(sngTotStress(2, i, j, k)) > sngTempArray3G1(i, 1, 2) Then
-                            sngTempArray3G1(i, 1, 2) = Math.Abs(sngTotStress(2, i, j, k))
-                            sngTempArray3G1(i, 2, 2) = j * 2 - 1
+                        If Math.Abs(sngTotStress(2, i, j, k)) > sngTempArrayShrStr(i, 1, 2) Then
+                            sngTempArrayShrStr(i, 1, 2) = Math.Abs(sngTotStress(2, i, j, k))
+                            sngTempArrayShrStr(i, 2, 2) = j * 2 - 1
                         End If
 
                     Next
@@ -979,18 +976,18 @@ Partial Friend Class frmMain
                     .Cells(1, 3 * i - 1).Value = "Analysis " & i
                     .Cells(2, 3 * i - 1).Value = "Value"
                     .Cells(2, 3 * i - 0).Value = "Location (ft)"
-                    .Cells(3, 3 * i - 1).Value = CStr(sngTempArray(i, 1, 1))
-                    .Cells(3, 3 * i - 0).Value = CStr(sngTempArray(i, 2, 1))
-                    .Cells(4, 3 * i - 1).Value = CStr(sngTempArray1(i, 1, 1))
-                    .Cells(4, 3 * i - 0).Value = CStr(sngTempArray1(i, 2, 1))
-                    .Cells(5, 3 * i - 1).Value = CStr(sngTempArray(i, 1, 2))
-                    .Cells(5, 3 * i - 0).Value = CStr(sngTempArray(i, 2, 2))
-                    .Cells(6, 3 * i - 1).Value = CStr(sngTempArray1(i, 1, 2))
-                    .Cells(6, 3 * i - 0).Value = CStr(sngTempArray1(i, 2, 2))
-                    .Cells(8, 3 * i - 1).Value = CStr(sngTempArray2(i, 1, 1))
-                    .Cells(8, 3 * i - 0).Value = CStr(sngTempArray2(i, 2, 1))
-                    .Cells(9, 3 * i - 1).Value = CStr(sngTempArray2(i, 1, 2))
-                    .Cells(9, 3 * i - 0).Value = CStr(sngTempArray2(i, 2, 2))
+                    .Cells(3, 3 * i - 1).Value = CStr(sngTempArrayUpDeflect(i, 1, 1))
+                    .Cells(3, 3 * i - 0).Value = CStr(sngTempArrayUpDeflect(i, 2, 1))
+                    .Cells(4, 3 * i - 1).Value = CStr(sngTempArrayDownDeflect(i, 1, 1))
+                    .Cells(4, 3 * i - 0).Value = CStr(sngTempArrayDownDeflect(i, 2, 1))
+                    .Cells(5, 3 * i - 1).Value = CStr(sngTempArrayUpDeflect(i, 1, 2))
+                    .Cells(5, 3 * i - 0).Value = CStr(sngTempArrayUpDeflect(i, 2, 2))
+                    .Cells(6, 3 * i - 1).Value = CStr(sngTempArrayDownDeflect(i, 1, 2))
+                    .Cells(6, 3 * i - 0).Value = CStr(sngTempArrayDownDeflect(i, 2, 2))
+                    .Cells(8, 3 * i - 1).Value = CStr(sngTempArrayRotation(i, 1, 1))
+                    .Cells(8, 3 * i - 0).Value = CStr(sngTempArrayRotation(i, 2, 1))
+                    .Cells(9, 3 * i - 1).Value = CStr(sngTempArrayRotation(i, 1, 2))
+                    .Cells(9, 3 * i - 0).Value = CStr(sngTempArrayRotation(i, 2, 2))
                     .Cells(11, 3 * i - 1).Value = CStr(sngTempArrayShear(i, 1, 1))
                     .Cells(11, 3 * i - 0).Value = CStr(sngTempArrayShear(i, 2, 1))
                     .Cells(12, 3 * i - 1).Value = CStr(sngTempArrayPMom(i, 1, 1))
@@ -1008,18 +1005,18 @@ Partial Friend Class frmMain
                     .Cells(18, 3 * i - 1).Value = CStr(sngTempArrayTorque(i, 1, 2))
                     .Cells(18, 3 * i - 0).Value = CStr(sngTempArrayTorque(i, 2, 2))
 
-                    .Cells(20, 3 * i - 1).Value = CStr(sngTempArray1G1(i, 1, 1))
-                    .Cells(20, 3 * i - 0).Value = CStr(sngTempArray1G1(i, 2, 1))
-                    .Cells(21, 3 * i - 1).Value = CStr(sngTempArray2G1(i, 1, 1))
-                    .Cells(21, 3 * i - 0).Value = CStr(sngTempArray2G1(i, 2, 1))
-                    .Cells(22, 3 * i - 1).Value = CStr(sngTempArray3G1(i, 1, 1))
-                    .Cells(22, 3 * i - 0).Value = CStr(sngTempArray3G1(i, 2, 1))
-                    .Cells(23, 3 * i - 1).Value = CStr(sngTempArray1G1(i, 1, 2))
-                    .Cells(23, 3 * i - 0).Value = CStr(sngTempArray1G1(i, 2, 2))
-                    .Cells(24, 3 * i - 1).Value = CStr(sngTempArray2G1(i, 1, 2))
-                    .Cells(24, 3 * i - 0).Value = CStr(sngTempArray2G1(i, 2, 2))
-                    .Cells(25, 3 * i - 1).Value = CStr(sngTempArray3G1(i, 1, 2))
-                    .Cells(25, 3 * i - 0).Value = CStr(sngTempArray3G1(i, 2, 2))
+                    .Cells(20, 3 * i - 1).Value = CStr(sngTempArrayPosNStr(i, 1, 1))
+                    .Cells(20, 3 * i - 0).Value = CStr(sngTempArrayPosNStr(i, 2, 1))
+                    .Cells(21, 3 * i - 1).Value = CStr(sngTempArrayNegNStr(i, 1, 1))
+                    .Cells(21, 3 * i - 0).Value = CStr(sngTempArrayNegNStr(i, 2, 1))
+                    .Cells(22, 3 * i - 1).Value = CStr(sngTempArrayShrStr(i, 1, 1))
+                    .Cells(22, 3 * i - 0).Value = CStr(sngTempArrayShrStr(i, 2, 1))
+                    .Cells(23, 3 * i - 1).Value = CStr(sngTempArrayPosNStr(i, 1, 2))
+                    .Cells(23, 3 * i - 0).Value = CStr(sngTempArrayPosNStr(i, 2, 2))
+                    .Cells(24, 3 * i - 1).Value = CStr(sngTempArrayNegNStr(i, 1, 2))
+                    .Cells(24, 3 * i - 0).Value = CStr(sngTempArrayNegNStr(i, 2, 2))
+                    .Cells(25, 3 * i - 1).Value = CStr(sngTempArrayShrStr(i, 1, 2))
+                    .Cells(25, 3 * i - 0).Value = CStr(sngTempArrayShrStr(i, 2, 2))
 
                     ' Row 26 sits between the stress block and the brace blocks. It relabels the
                     ' location column for the brace rows, which hold brace numbers.
@@ -1406,12 +1403,12 @@ Partial Friend Class frmMain
                     .Cells(2, 3 * i - 0).Value = "Location (ft)"
                     ' These are total values from the arrays filled before the branch split. The
                     ' incremental maxima are not shown for a buckling run.
-                    .Cells(3, 3 * i - 1).Value = CStr(sngTempArray(i, 1, 2))
-                    .Cells(3, 3 * i - 0).Value = CStr(sngTempArray(i, 2, 2))
-                    .Cells(4, 3 * i - 1).Value = CStr(sngTempArray1(i, 1, 2))
-                    .Cells(4, 3 * i - 0).Value = CStr(sngTempArray1(i, 2, 2))
-                    .Cells(6, 3 * i - 1).Value = CStr(sngTempArray2(i, 1, 2))
-                    .Cells(6, 3 * i - 0).Value = CStr(sngTempArray2(i, 2, 2))
+                    .Cells(3, 3 * i - 1).Value = CStr(sngTempArrayUpDeflect(i, 1, 2))
+                    .Cells(3, 3 * i - 0).Value = CStr(sngTempArrayUpDeflect(i, 2, 2))
+                    .Cells(4, 3 * i - 1).Value = CStr(sngTempArrayDownDeflect(i, 1, 2))
+                    .Cells(4, 3 * i - 0).Value = CStr(sngTempArrayDownDeflect(i, 2, 2))
+                    .Cells(6, 3 * i - 1).Value = CStr(sngTempArrayRotation(i, 1, 2))
+                    .Cells(6, 3 * i - 0).Value = CStr(sngTempArrayRotation(i, 2, 2))
                     .Cells(8, 3 * i - 1).Value = CStr(sngTempArrayShear(i, 1, 2))
                     .Cells(8, 3 * i - 0).Value = CStr(sngTempArrayShear(i, 2, 2))
                     .Cells(9, 3 * i - 1).Value = CStr(sngTempArrayPMom(i, 1, 2))
@@ -1421,12 +1418,12 @@ Partial Friend Class frmMain
                     .Cells(11, 3 * i - 1).Value = CStr(sngTempArrayTorque(i, 1, 2))
                     .Cells(11, 3 * i - 0).Value = CStr(sngTempArrayTorque(i, 2, 2))
 
-                    .Cells(13, 3 * i - 1).Value = CStr(sngTempArray1G1(i, 1, 2))
-                    .Cells(13, 3 * i - 0).Value = CStr(sngTempArray1G1(i, 2, 2))
-                    .Cells(14, 3 * i - 1).Value = CStr(sngTempArray2G1(i, 1, 2))
-                    .Cells(14, 3 * i - 0).Value = CStr(sngTempArray2G1(i, 2, 2))
-                    .Cells(15, 3 * i - 1).Value = CStr(sngTempArray3G1(i, 1, 2))
-                    .Cells(15, 3 * i - 0).Value = CStr(sngTempArray3G1(i, 2, 2))
+                    .Cells(13, 3 * i - 1).Value = CStr(sngTempArrayPosNStr(i, 1, 2))
+                    .Cells(13, 3 * i - 0).Value = CStr(sngTempArrayPosNStr(i, 2, 2))
+                    .Cells(14, 3 * i - 1).Value = CStr(sngTempArrayNegNStr(i, 1, 2))
+                    .Cells(14, 3 * i - 0).Value = CStr(sngTempArrayNegNStr(i, 2, 2))
+                    .Cells(15, 3 * i - 1).Value = CStr(sngTempArrayShrStr(i, 1, 2))
+                    .Cells(15, 3 * i - 0).Value = CStr(sngTempArrayShrStr(i, 2, 2))
                     If intOutNofTplBrc > 0 Or intOutNofIntBrc > 0 Or intOutNofExtBrc > 0 Then
                         .Cells(16, 3 * i - 0).Value = "Brace #"
                     End If
@@ -1483,18 +1480,18 @@ Partial Friend Class frmMain
                     End If
                     ' Eigenvalues go only in the value column 3i-1. The location column stays
                     ' empty for these rows.
-                    .Cells(32 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVecs(i, 1))
+                    .Cells(32 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVals(i, 1))
                     If intNofEigvecs > 1 Then
-                        .Cells(33 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVecs(i, 2))
+                        .Cells(33 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVals(i, 2))
                     End If
                     If intNofEigvecs > 2 Then
-                        .Cells(34 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVecs(i, 3))
+                        .Cells(34 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVals(i, 3))
                     End If
                     If intNofEigvecs > 3 Then
-                        .Cells(35 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVecs(i, 4))
+                        .Cells(35 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVals(i, 4))
                     End If
                     If intNofEigvecs > 4 Then
-                        .Cells(36 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVecs(i, 5))
+                        .Cells(36 - intOffSet, 3 * i - 1).Value = CStr(sngEigenVals(i, 5))
                     End If
                 Next
             End With

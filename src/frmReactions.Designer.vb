@@ -14,7 +14,7 @@ Partial Class frmReactions
 	Public WithEvents optTotal As System.Windows.Forms.RadioButton
 	Public WithEvents optIncremental As System.Windows.Forms.RadioButton
 	Public WithEvents lblReactions As System.Windows.Forms.Label
-	Public WithEvents fraStress2 As System.Windows.Forms.GroupBox
+	Public WithEvents fraReactions As System.Windows.Forms.GroupBox
 
 	<System.Diagnostics.DebuggerStepThrough()> _
 	Private Sub InitializeComponent()
@@ -24,9 +24,9 @@ Partial Class frmReactions
 		Me.optTotal = New System.Windows.Forms.RadioButton
 		Me.optIncremental = New System.Windows.Forms.RadioButton
 		Me.lblReactions = New System.Windows.Forms.Label
-		Me.fraStress2 = New System.Windows.Forms.GroupBox
+		Me.fraReactions = New System.Windows.Forms.GroupBox
 		CType(Me.ReactionGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-		Me.fraStress2.SuspendLayout()
+		Me.fraReactions.SuspendLayout()
 		Me.SuspendLayout()
 		'
 		'cmdCancel
@@ -88,26 +88,26 @@ Partial Class frmReactions
 		Me.lblReactions.TabIndex = 9
 		Me.lblReactions.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 		'
-		'fraStress2
+		'fraReactions
 		'
-		Me.fraStress2.BackColor = System.Drawing.SystemColors.Control
-		Me.fraStress2.Controls.Add(Me.optIncremental)
-		Me.fraStress2.Controls.Add(Me.optTotal)
-		Me.fraStress2.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.fraStress2.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.fraStress2.Location = New System.Drawing.Point(222, 12)
-		Me.fraStress2.Name = "fraStress2"
-		Me.fraStress2.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.fraStress2.Size = New System.Drawing.Size(169, 33)
-		Me.fraStress2.TabIndex = 10
-		Me.fraStress2.TabStop = False
+		Me.fraReactions.BackColor = System.Drawing.SystemColors.Control
+		Me.fraReactions.Controls.Add(Me.optIncremental)
+		Me.fraReactions.Controls.Add(Me.optTotal)
+		Me.fraReactions.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.fraReactions.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.fraReactions.Location = New System.Drawing.Point(222, 12)
+		Me.fraReactions.Name = "fraReactions"
+		Me.fraReactions.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.fraReactions.Size = New System.Drawing.Size(169, 33)
+		Me.fraReactions.TabIndex = 10
+		Me.fraReactions.TabStop = False
 		'
 		'frmReactions
 		'
 		Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
 		Me.CancelButton = Me.cmdCancel
 		Me.ClientSize = New System.Drawing.Size(408, 319)
-		Me.Controls.Add(Me.fraStress2)
+		Me.Controls.Add(Me.fraReactions)
 		Me.Controls.Add(Me.ReactionGrid)
 		Me.Controls.Add(Me.cmdCancel)
 		Me.Controls.Add(Me.lblReactions)
@@ -120,7 +120,7 @@ Partial Class frmReactions
 		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
 		Me.Text = "Support Reactions"
 		CType(Me.ReactionGrid, System.ComponentModel.ISupportInitialize).EndInit()
-		Me.fraStress2.ResumeLayout(False)
+		Me.fraReactions.ResumeLayout(False)
 		Me.ResumeLayout(False)
 	End Sub
 #End Region 

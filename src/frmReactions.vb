@@ -41,7 +41,7 @@ Public Class frmReactions
 			' With blnBuckle set, the user cannot switch between the two views.
 			optIncremental.Enabled = False
 			optTotal.Enabled = False
-			lblReactions.text = "Total Reactions (kips)"
+			lblReactions.Text = "Total Reactions (kips)"
 		End If
 	End Sub
 

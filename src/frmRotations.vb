@@ -22,7 +22,7 @@ Friend Class frmRotations
 	End Sub
 	
 	Private Sub cmdIncRotation_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdIncRotation.Click
-		Dim dummy As Short
+		Dim intRun As Short
 		Dim counter As Short
 		Dim icount As Short
 		
@@ -46,17 +46,17 @@ Friend Class frmRotations
 				' Cross-sections are labelled at 2 ft spacing from 0, so row 1 shows 0 and row 4
 				' shows 6.
 				RotationGrid.set_TextMatrix(icount, 0, CStr((icount - 1) * 2))
-				For dummy = 1 To intOutNofRuns
+				For intRun = 1 To intOutNofRuns
 					' The rotation arrays are indexed (run, cross-section), both starting at 1.
-					RotationGrid.set_TextMatrix(icount, dummy, CStr(sngIncRotation(dummy, icount)))
-				Next dummy
+					RotationGrid.set_TextMatrix(icount, intRun, CStr(sngIncRotation(intRun, icount)))
+				Next intRun
 			Next icount
 		End If
 		
 	End Sub
 	
 	Private Sub cmdTotRotation_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTotRotation.Click
-		Dim dummy As Short
+		Dim intRun As Short
 		Dim counter As Short
 		Dim icount As Short
 		
@@ -81,18 +81,16 @@ Friend Class frmRotations
 			
 			For icount = 1 To intCsec
 				RotationGrid.set_TextMatrix(icount, 0, CStr((icount - 1) * 2))
-				For dummy = 1 To intOutNofRuns
-					RotationGrid.set_TextMatrix(icount, dummy, CStr(sngTotRotation(dummy, icount)))
-				Next dummy
+				For intRun = 1 To intOutNofRuns
+					RotationGrid.set_TextMatrix(icount, intRun, CStr(sngTotRotation(intRun, icount)))
+				Next intRun
 			Next icount
 		End If
 		
 	End Sub
 	
 	Private Sub cmdPlotIncRotation_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPlotIncRotation.Click
-		Dim icount As Short
 		Dim count1 As Short
-		Dim dummy As Short
 		Dim counter As Short
 		
 		With frmGraph1.DefInstance.MSChart1
@@ -117,7 +115,7 @@ Friend Class frmRotations
 				
 				For counter = 1 To intOutNofRuns
 					For count1 = 1 To intCsec
-						.Column = counter : .Row = count1 : .data = sngIncRotation(counter, count1)
+						.Column = counter : .Row = count1 : .Data = sngIncRotation(counter, count1)
 					Next count1
 				Next counter
 				
@@ -130,9 +128,7 @@ Friend Class frmRotations
     End Sub
 	
 	Private Sub cmdPlotTotRotation_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPlotTotRotation.Click
-		Dim icount As Short
 		Dim count1 As Short
-		Dim dummy As Short
 		Dim counter As Short
 		
 		With frmGraph1.DefInstance.MSChart1
@@ -157,7 +153,7 @@ Friend Class frmRotations
 				
 				For counter = 1 To intOutNofRuns
 					For count1 = 1 To intCsec
-						.Column = counter : .Row = count1 : .data = sngTotRotation(counter, count1)
+						.Column = counter : .Row = count1 : .Data = sngTotRotation(counter, count1)
 					Next count1
 				Next counter
 				

@@ -28,14 +28,14 @@ Friend Class frmShowExtBrc
 
     End Sub
     Public Sub frmShowExtBrc_Paint(ByVal Sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
-        Dim rdPen As New Pen(Color.Black, 2)
+        Dim Pen1 As New Pen(Color.Black, 2)
         ' Triangle edges meet at (96,88), (296,88) and apex (196,208), which sits on the base line
         ' drawn from x 76 to 316.
-        e.Graphics.DrawLine(rdPen, 96, 88, 296, 88)
-        e.Graphics.DrawLine(rdPen, 96, 88, 196, 208)
-        e.Graphics.DrawLine(rdPen, 196, 208, 296, 88)
-        e.Graphics.DrawLine(rdPen, 76, 208, 316, 208)
-        rdPen.Dispose()
+        e.Graphics.DrawLine(Pen1, 96, 88, 296, 88)
+        e.Graphics.DrawLine(Pen1, 96, 88, 196, 208)
+        e.Graphics.DrawLine(Pen1, 196, 208, 296, 88)
+        e.Graphics.DrawLine(Pen1, 76, 208, 316, 208)
+        Pen1.Dispose()
     End Sub
 
     Private Sub frmShowExtBrc_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed

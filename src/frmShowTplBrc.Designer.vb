@@ -13,9 +13,9 @@ Partial Class frmShowTplBrc
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
     Public ToolTip1 As System.Windows.Forms.ToolTip
-    Public WithEvents lblLabel3 As System.Windows.Forms.Label
-    Public WithEvents lblLabel2 As System.Windows.Forms.Label
-    Public WithEvents lblLabel1 As System.Windows.Forms.Label
+    Public WithEvents lblShowTplBrc As System.Windows.Forms.Label
+    Public WithEvents lblTplBrcType1 As System.Windows.Forms.Label
+    Public WithEvents lblTplBrcType2 As System.Windows.Forms.Label
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.
     'Do not modify it using the code editor.
@@ -24,59 +24,59 @@ Partial Class frmShowTplBrc
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmShowTplBrc))
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.lblLabel3 = New System.Windows.Forms.Label
-        Me.lblLabel2 = New System.Windows.Forms.Label
-        Me.lblLabel1 = New System.Windows.Forms.Label
+        Me.lblShowTplBrc = New System.Windows.Forms.Label
+        Me.lblTplBrcType1 = New System.Windows.Forms.Label
+        Me.lblTplBrcType2 = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
-        'lblLabel3
+        'lblShowTplBrc
         '
-        Me.lblLabel3.BackColor = System.Drawing.Color.White
-        Me.lblLabel3.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblLabel3.Font = New System.Drawing.Font("Arial", 13.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblLabel3.ForeColor = System.Drawing.Color.Red
-        Me.lblLabel3.Location = New System.Drawing.Point(112, 16)
-        Me.lblLabel3.Name = "lblLabel3"
-        Me.lblLabel3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblLabel3.Size = New System.Drawing.Size(216, 24)
-        Me.lblLabel3.TabIndex = 2
-        Me.lblLabel3.Text = "Top Lateral Brace Types"
-        Me.lblLabel3.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.lblShowTplBrc.BackColor = System.Drawing.Color.White
+        Me.lblShowTplBrc.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblShowTplBrc.Font = New System.Drawing.Font("Arial", 13.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblShowTplBrc.ForeColor = System.Drawing.Color.Red
+        Me.lblShowTplBrc.Location = New System.Drawing.Point(112, 16)
+        Me.lblShowTplBrc.Name = "lblShowTplBrc"
+        Me.lblShowTplBrc.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblShowTplBrc.Size = New System.Drawing.Size(216, 24)
+        Me.lblShowTplBrc.TabIndex = 2
+        Me.lblShowTplBrc.Text = "Top Lateral Brace Types"
+        Me.lblShowTplBrc.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        'lblLabel2
+        'lblTplBrcType1
         '
-        Me.lblLabel2.BackColor = System.Drawing.Color.White
-        Me.lblLabel2.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblLabel2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblLabel2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblLabel2.Location = New System.Drawing.Point(294, 128)
-        Me.lblLabel2.Name = "lblLabel2"
-        Me.lblLabel2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblLabel2.Size = New System.Drawing.Size(48, 24)
-        Me.lblLabel2.TabIndex = 1
-        Me.lblLabel2.Text = "Type 1"
-        Me.lblLabel2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.lblTplBrcType1.BackColor = System.Drawing.Color.White
+        Me.lblTplBrcType1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblTplBrcType1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTplBrcType1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblTplBrcType1.Location = New System.Drawing.Point(294, 128)
+        Me.lblTplBrcType1.Name = "lblTplBrcType1"
+        Me.lblTplBrcType1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblTplBrcType1.Size = New System.Drawing.Size(48, 24)
+        Me.lblTplBrcType1.TabIndex = 1
+        Me.lblTplBrcType1.Text = "Type 1"
+        Me.lblTplBrcType1.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        'lblLabel1
+        'lblTplBrcType2
         '
-        Me.lblLabel1.BackColor = System.Drawing.Color.White
-        Me.lblLabel1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.lblLabel1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblLabel1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.lblLabel1.Location = New System.Drawing.Point(96, 128)
-        Me.lblLabel1.Name = "lblLabel1"
-        Me.lblLabel1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblLabel1.Size = New System.Drawing.Size(48, 24)
-        Me.lblLabel1.TabIndex = 0
-        Me.lblLabel1.Text = "Type 2"
-        Me.lblLabel1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.lblTplBrcType2.BackColor = System.Drawing.Color.White
+        Me.lblTplBrcType2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblTplBrcType2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTplBrcType2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.lblTplBrcType2.Location = New System.Drawing.Point(96, 128)
+        Me.lblTplBrcType2.Name = "lblTplBrcType2"
+        Me.lblTplBrcType2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lblTplBrcType2.Size = New System.Drawing.Size(48, 24)
+        Me.lblTplBrcType2.TabIndex = 0
+        Me.lblTplBrcType2.Text = "Type 2"
+        Me.lblTplBrcType2.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'frmShowTplBrc
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(432, 311)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblLabel3, Me.lblLabel2, Me.lblLabel1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblShowTplBrc, Me.lblTplBrcType1, Me.lblTplBrcType2})
         Me.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

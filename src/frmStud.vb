@@ -56,7 +56,7 @@ Friend Class frmStud
 	Private intStudFrm As Short
 	
 	Private Sub frmStud_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim intStudNo, intTemp As Short
+        Dim intStudNo As Short
 		
 		
 		txtText1.Visible = False
@@ -100,7 +100,6 @@ Friend Class frmStud
 			StudGrid.Rows = 1
 			StudGrid.FixedRows = 0
 			StudGrid.AddItem(1 & vbTab & (Nothing) & vbTab & (Nothing) & vbTab & (Nothing))
-			intTemp = StudGrid.FixedRows
 			StudGrid.FixedRows = 1
 			intStudFrm = 1
 		End If
@@ -132,7 +131,7 @@ Friend Class frmStud
 	End Sub
 	
 	Private Sub cmdRemStdSpc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemStdSpc.Click
-		Dim intStudNo, intTemp As Short
+		Dim intStudNo As Short
 		
 		If txtRemStdSpc.Text = vbNullString Then Exit Sub
 		
@@ -141,12 +140,11 @@ Friend Class frmStud
 		If CShort(txtRemStdSpc.Text) <= intStudFrm And CShort(txtRemStdSpc.Text) > 0 Then
 			txtText1.Visible = False
 
-            intTemp = StudGrid.FixedRows
             ' The header is unfixed before the row is removed so the last remaining region row can
             ' also be deleted.
             StudGrid.FixedRows = 0
 			
-			StudGrid.RemoveItem(CInt(CShort(txtRemStdSpc.Text)))
+			StudGrid.RemoveItem(CShort(txtRemStdSpc.Text))
 			
 			' Rows below the removed one move up and are renumbered. Removing row 2 of 4 renumbers
 			' the old rows 3 and 4 as 2 and 3.

@@ -116,22 +116,22 @@ Friend Class frmSupport
     End Sub
 	
 	Private Sub cmdSaveData_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSaveData.Click
-		Dim strSupport As String
+		Dim strError As String
 		
 		' Blank entries are checked over all rows before any range check, so a blank cell never
 		' reaches CDbl.
 		For I As Short = 1 To intSupportFrm
 			If SupportGrid.TextMatrix(I, 1) = vbNullString Then
-				strSupport = "Missing location entry for Support " & CStr(I)
-				MsgBox(strSupport, MsgBoxStyle.Critical, "Missing Input")
+				strError = "Missing location entry for Support " & CStr(I)
+				MsgBox(strError, MsgBoxStyle.Critical, "Missing Input")
 				Exit Sub
 			End If
 		Next I
 		
 		For I As Short = 1 To intSupportFrm
 			If CDbl(SupportGrid.TextMatrix(I, 1)) > dblLgbr Then
-				strSupport = "The location entry for Support " & CStr(I) & " is greater than the bridge length"
-				MsgBox(strSupport, MsgBoxStyle.Critical, "Invalid Input")
+				strError = "The location entry for Support " & CStr(I) & " is greater than the bridge length"
+				MsgBox(strError, MsgBoxStyle.Critical, "Invalid Input")
 				Exit Sub
 			End If
 		Next I

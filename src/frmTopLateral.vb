@@ -54,8 +54,6 @@ Partial Friend Class frmTopLateral
     Private Sub cmdIncForces_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdIncForces.Click
         Dim a As Short
         Dim b As Short
-        Dim c As Short
-        Dim d As Short
         Me.lblTopLtrFor.Text = "Incremental Forces (kips)"
         ' There are four fixed columns (brace number, type, start, end), a blank spacer at column
         ' 4, then one column per run. For example, 3 runs gives 8 columns, with runs in columns 5
@@ -211,8 +209,6 @@ Partial Friend Class frmTopLateral
         frmTopLateral.DefInstance.TplForGrid.ColAlignment(4) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
         Dim a As Short
         Dim b As Short
-        Dim c As Short
-        Dim d As Short
         For a = 1 To intOutNofRuns
             ' Each run column holds the accumulated total after that analysis, not that run's
             ' increment.

@@ -84,8 +84,8 @@ Public Class AnalysisTests
         Assert.True(Main.mnuBuckledShape.Enabled)
         Assert.True(Main.mnuExternalBrc.Enabled)
         ReadBuckledShape2()
-        Assert.True(sngEigenVecs(1, 1) > 0)
-        Assert.True(sngEigenVecs(1, 2) >= sngEigenVecs(1, 1))
+        Assert.True(sngEigenVals(1, 1) > 0)
+        Assert.True(sngEigenVals(1, 2) >= sngEigenVals(1, 1))
         ReadCsecForces()
         Assert.NotEqual(0, sngIncTorque(1, 2))
     End Sub

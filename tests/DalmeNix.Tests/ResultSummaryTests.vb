@@ -7,7 +7,7 @@ Public Class ResultSummaryTests
     <Fact>
     Public Sub ExportSavesEverySheetWithItsNumbers()
         AnalysisTests.Analyse("TwoGirdersCurved", buckle:=False)
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "i6b export.xls")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "DalroLin export.xls")
         IO.File.Delete(file)
         Using answer As New DialogAnswer("Save")
             answer.FileName = file

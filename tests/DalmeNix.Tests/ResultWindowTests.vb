@@ -235,9 +235,9 @@ Public Class ResultWindowTests
                                               Assert.Equal(intOutNofRuns, w.lstAnalysis.Items.Count)
                                               Assert.Equal(intCsec, w.lstLocation.Items.Count)
                                               w.lstAnalysis.SelectedIndex = 1
-                                              Assert.Equal(CStr(sngEigenVecs(2, 2)), w.lstEigenvalue.Items(1))
+                                              Assert.Equal(CStr(sngEigenVals(2, 2)), w.lstEigenvalue.Items(1))
                                               w.lstAnalysis.SelectedIndex = 0
-                                              Assert.Equal(CStr(sngEigenVecs(1, 2)), w.lstEigenvalue.Items(1))
+                                              Assert.Equal(CStr(sngEigenVals(1, 2)), w.lstEigenvalue.Items(1))
                                               w.lstEigenvalue.SelectedIndex = 1
                                               Dim held As HashSet(Of Point) = RedPixels(w)
                                               w.lstLocation.SelectedIndex = 32
@@ -319,7 +319,7 @@ Public Class ResultWindowTests
                                          Assert.Equal(15 + 10 + intNofEigvecs + 1, CInt(w.SummaryGrid.Rows))
                                          Assert.Equal("Positive Internal Brace Axial Force (kips)", w.SummaryGrid.get_TextMatrix(21, 0))
                                          Assert.Equal("Second Eigenvalue", w.SummaryGrid.get_TextMatrix(27, 0))
-                                         Assert.Equal(CStr(sngEigenVecs(2, 2)), w.SummaryGrid.get_TextMatrix(27, 4))
+                                         Assert.Equal(CStr(sngEigenVals(2, 2)), w.SummaryGrid.get_TextMatrix(27, 4))
                                      End Sub))
     End Sub
 End Class
