@@ -2122,7 +2122,7 @@ ReadFailed:
     ''' </summary>
     Sub ReadTplForces()
 
-        Dim a, b, c, intShorty As Short, StrA As String
+        Dim a, b, c, intShort As Short, StrA As String
 
         ReDim sngIncTplFor(intOutNofRuns, intOutNofTplBrc)
         ReDim sngTotTplFor(intOutNofRuns, intOutNofTplBrc)
@@ -2149,7 +2149,7 @@ ReadFailed:
             End If
 
             For c = 1 To intOutNofTplBrc
-                Input(12, intShorty)
+                Input(12, intShort)
                 Input(12, sngIncTplFor(a, c))
             Next
         Next

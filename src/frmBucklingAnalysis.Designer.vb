@@ -11,7 +11,7 @@ Partial Class frmBucklingAnalysis
 	End Sub
 	Friend WithEvents cmdOkay As System.Windows.Forms.Button
 	Friend WithEvents cmdCancel As System.Windows.Forms.Button
-	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents lblNofEigen As System.Windows.Forms.Label
 	Public WithEvents txtNofEigen As System.Windows.Forms.TextBox
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
@@ -23,7 +23,7 @@ Partial Class frmBucklingAnalysis
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmBucklingAnalysis))
         Me.cmdOkay = New System.Windows.Forms.Button
         Me.cmdCancel = New System.Windows.Forms.Button
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.lblNofEigen = New System.Windows.Forms.Label
         Me.txtNofEigen = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
@@ -42,13 +42,13 @@ Partial Class frmBucklingAnalysis
         Me.cmdCancel.TabIndex = 3
         Me.cmdCancel.Text = "Cancel"
         '
-        'Label1
+        'lblNofEigen
         '
-        Me.Label1.Location = New System.Drawing.Point(56, 24)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(218, 16)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Number of buckling modes desired (1 to 5)"
+        Me.lblNofEigen.Location = New System.Drawing.Point(56, 24)
+        Me.lblNofEigen.Name = "lblNofEigen"
+        Me.lblNofEigen.Size = New System.Drawing.Size(218, 16)
+        Me.lblNofEigen.TabIndex = 0
+        Me.lblNofEigen.Text = "Number of buckling modes desired (1 to 5)"
         '
         'txtNofEigen
         '
@@ -67,7 +67,7 @@ Partial Class frmBucklingAnalysis
         Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(280, 101)
         Me.Controls.Add(Me.txtNofEigen)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblNofEigen)
         Me.Controls.Add(Me.cmdCancel)
         Me.Controls.Add(Me.cmdOkay)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle

@@ -245,7 +245,7 @@ Partial Friend Class frmMain
             End If
             For j = 1 To intNofSupport
                 ' The location column is the support position itself, not the 2 ft grid.
-                sngTempArrayL(j - 1, 0) = CSng(dblLocSupport(j))
+                sngTempArrayL(j - 1, 0) = dblLocSupport(j)
             Next
             For i = 1 To intNofRuns
                 If intNgird = 1 Then
@@ -296,7 +296,7 @@ Partial Friend Class frmMain
                 ' Row 0 is reserved for component numbers, so brace j goes in row j and the block
                 ' is intOutNofIntBrc + 1 rows written from A3.
                 For j = 1 To intOutNofIntBrc
-                    sngTempArrayL(j, 0) = CSng(dblOutLocIntBrc(j))
+                    sngTempArrayL(j, 0) = dblOutLocIntBrc(j)
                 Next
                 ' Each run takes 4 columns, one per force component. Run i starts at column
                 ' 4*(i-1)+2: run 2 starts at column 6.
@@ -331,7 +331,7 @@ Partial Friend Class frmMain
 
                 ReDim sngTempArrayL(intOutNofExtBrc, 5 * intOutNofRuns)
                 For j = 1 To intOutNofExtBrc
-                    sngTempArrayL(j, 0) = CSng(dblOutLocExtBrc(j))
+                    sngTempArrayL(j, 0) = dblOutLocExtBrc(j)
                 Next
                 ' External braces have 5 components, so each run takes 5 columns. Run i starts at
                 ' column 5*(i-1)+2.
@@ -367,8 +367,8 @@ Partial Friend Class frmMain
                     ' The first two columns hold each brace's start and end location, so run i
                     ' goes in array column i + 1, which is sheet column i + 2.
                     For j = 1 To intOutNofTplBrc
-                        sngTempArrayL(j - 1, 0) = CSng(dblOutLoc1TplBrc(j))
-                        sngTempArrayL(j - 1, 1) = CSng(dblOutLoc2TplBrc(j))
+                        sngTempArrayL(j - 1, 0) = dblOutLoc1TplBrc(j)
+                        sngTempArrayL(j - 1, 1) = dblOutLoc2TplBrc(j)
                     Next
                     For i = 1 To intOutNofRuns
                         .Cells(2, 1 + i + 1).Value = "Run " & i
@@ -385,8 +385,8 @@ Partial Friend Class frmMain
                     ' braces and the second half inner braces. Both halves share the locations of
                     ' the first half.
                     For j = 1 To intOutNofTplBrc / 2
-                        sngTempArrayL(j - 1, 0) = CSng(dblOutLoc1TplBrc(j))
-                        sngTempArrayL(j - 1, 1) = CSng(dblOutLoc2TplBrc(j))
+                        sngTempArrayL(j - 1, 0) = dblOutLoc1TplBrc(j)
+                        sngTempArrayL(j - 1, 1) = dblOutLoc2TplBrc(j)
                     Next
                     For i = 1 To intOutNofRuns
 

@@ -150,7 +150,7 @@ Partial Friend Class frmMain
 		
 		'Bottom Flange
 		If intNofBtfThk > 0 And dblLgbr > 0 Then
-			Dim wbtfthk() As Double = Nothing
+			Dim wbtfthk() As Double
 			ReDim wbtfthk(intNofBtfThk)
 			'===========================================
 			'wpage = pageplate * 0.9 * height / total pago length of whole girder

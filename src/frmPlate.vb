@@ -111,7 +111,7 @@ Partial Friend Class frmPlate
         If intNofWebThk = 0 Then
             WebGrid.Rows = 1
             WebGrid.FixedRows = 0
-            WebGrid.AddItem(CStr(1) & vbTab & Nothing & vbTab & Nothing)
+            WebGrid.AddItem(1 & vbTab & Nothing & vbTab & Nothing)
             WebGrid.FixedRows = 1
             intWebFrm = 1
         End If
@@ -151,7 +151,7 @@ Partial Friend Class frmPlate
         If intNofBtfThk = 0 Then
             BtfGrid.Rows = 1
             BtfGrid.FixedRows = 0
-            BtfGrid.AddItem(CStr(1) & vbTab & Nothing & vbTab & Nothing)
+            BtfGrid.AddItem(1 & vbTab & Nothing & vbTab & Nothing)
             BtfGrid.FixedRows = 1
             intBtfFrm = 1
         End If
@@ -188,7 +188,7 @@ Partial Friend Class frmPlate
         If intNofTpfThk = 0 Then
             TpfGrid.Rows = 1
             TpfGrid.FixedRows = 0
-            TpfGrid.AddItem(CStr(1) & vbTab & Nothing & vbTab & Nothing)
+            TpfGrid.AddItem(1 & vbTab & Nothing & vbTab & Nothing)
             TpfGrid.FixedRows = 1
             intTpfFrm = 1
         End If
