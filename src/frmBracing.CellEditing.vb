@@ -283,28 +283,28 @@ Partial Friend Class frmBracing
 	''' and the grid always holds what the box shows.
 	''' </summary>
 	Private Sub txtText1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText1.TextChanged
-		' Write-back is skipped while frmSupport.IsInitializing is True, so filling the box during
+		' Write-back is skipped while IsInitializing is True, so filling the box during
 		' setup does not touch the grid.
-		If frmSupport.IsInitializing = True Then Exit Sub
+		If IsInitializing = True Then Exit Sub
 		' Row 0 and column 0 are never written from the box.
 		If (IntBrcGrid.Row = 0) Or (IntBrcGrid.Col = 0) Then Exit Sub
 		IntBrcGrid.Text = txtText1.Text
 	End Sub
 	
 	Private Sub txtText2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText2.TextChanged
-		If frmSupport.IsInitializing = True Then Exit Sub
+		If IsInitializing = True Then Exit Sub
 		If (ExtBrcGrid.Row = 0) Or (ExtBrcGrid.Col = 0) Then Exit Sub
 		ExtBrcGrid.Text = txtText2.Text
 	End Sub
 	
 	Private Sub txtText3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText3.TextChanged
-		If frmSupport.IsInitializing = True Then Exit Sub
+		If IsInitializing = True Then Exit Sub
 		If (TplBrcGrid.Row = 0) Or (TplBrcGrid.Col = 0) Then Exit Sub
 		TplBrcGrid.Text = txtText3.Text
 	End Sub
 	
 	Private Sub txtText4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText4.TextChanged
-		If frmSupport.IsInitializing = True Then Exit Sub
+		If IsInitializing = True Then Exit Sub
 		If (WebStfGrid.Row = 0) Or (WebStfGrid.Col = 0) Then Exit Sub
 		WebStfGrid.Text = txtText4.Text
 	End Sub

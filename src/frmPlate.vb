@@ -688,7 +688,7 @@ Partial Friend Class frmPlate
     End Sub
 
     Private Sub txtText1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText1.TextChanged
-        If frmSupport.IsInitializing = True Then Exit Sub
+        If IsInitializing = True Then Exit Sub
         ' Row and Col compared with Nothing mean 0, so the header row and the number column are
         ' never written from the editor.
         If WebGrid.Row = Nothing Or WebGrid.Col = Nothing Then
@@ -699,7 +699,7 @@ Partial Friend Class frmPlate
     End Sub
 
     Private Sub txtText2_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText2.TextChanged
-        If frmSupport.IsInitializing = True Then Exit Sub
+        If IsInitializing = True Then Exit Sub
         If BtfGrid.Row = Nothing Or BtfGrid.Col = Nothing Then
             Exit Sub
         End If
@@ -707,7 +707,7 @@ Partial Friend Class frmPlate
     End Sub
 
     Private Sub txtText3_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtText3.TextChanged
-        If frmSupport.IsInitializing = True Then Exit Sub
+        If IsInitializing = True Then Exit Sub
         If TpfGrid.Row = Nothing Or TpfGrid.Col = Nothing Then
             Exit Sub
         End If
