@@ -78,7 +78,7 @@ Friend Class frmInternalBrace
 	Private Sub cmdTabIncFor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTabIncFor.Click
 
 		'changes 1/3/97
-		Dim ch As Short
+		Dim intMember As Short
 		Dim q As Short
 		Dim J As Short
 
@@ -86,13 +86,13 @@ Friend Class frmInternalBrace
 		If IsNumeric(Me.lstMember.Text) = False Then
 			Exit Sub
 		Else
-			ch = CShort(Me.lstMember.Text)
-			If ch = 0 Then
+			intMember = CShort(Me.lstMember.Text)
+			If intMember = 0 Then
 				Exit Sub
 			End If
 		End If
 
-		Me.lblIntBrc.Text = "Incremental Forces in Member " & CStr(ch) & " (kips)"
+		Me.lblIntBrc.Text = "Incremental Forces in Member " & CStr(intMember) & " (kips)"
 
 		'set the number of rows and columns
 		IntForGrid.Cols = 4 + intOutNofRuns
@@ -123,7 +123,7 @@ Friend Class frmInternalBrace
 			'put the values in the data boxes
 			For J = 1 To intOutNofRuns
 				' Force arrays are indexed (run, brace, member), all starting at 1.
-				IntForGrid.set_TextMatrix(q, 3 + J, CStr(sngIncIntBrcF(J, q, ch)))
+				IntForGrid.set_TextMatrix(q, 3 + J, CStr(sngIncIntBrcF(J, q, intMember)))
 			Next J
 		Next q
 
@@ -132,15 +132,15 @@ Friend Class frmInternalBrace
 	Private Sub cmdTabTotFor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdTabTotFor.Click
 
 		'changes 1/3/97
-		Dim ch As Short
+		Dim intMember As Short
 		Dim q As Short
 		Dim J As Short
 
 		If IsNumeric(Me.lstMember.Text) = False Then
 			Exit Sub
 		Else
-			ch = CShort(Me.lstMember.Text)
-			If ch = 0 Then
+			intMember = CShort(Me.lstMember.Text)
+			If intMember = 0 Then
 				Exit Sub
 			End If
 		End If
@@ -148,9 +148,9 @@ Friend Class frmInternalBrace
 		' Buckling runs only have pre-buckling totals, so this button relabels them rather than
 		' switching views.
 		If blnBuckle = False Then
-			Me.lblIntBrc.Text = "Total Forces in Member " & CStr(ch) & " (kips)"
+			Me.lblIntBrc.Text = "Total Forces in Member " & CStr(intMember) & " (kips)"
 		ElseIf blnBuckle Then
-			Me.lblIntBrc.Text = "Pre-Buckling Forces in Member " & CStr(ch) & " (kips)"
+			Me.lblIntBrc.Text = "Pre-Buckling Forces in Member " & CStr(intMember) & " (kips)"
 		End If
 
 		'set the number of rows and columns
@@ -180,7 +180,7 @@ Friend Class frmInternalBrace
 			IntForGrid.set_TextMatrix(q, 3, " ")
 			'put the values in the data boxes
 			For J = 1 To intOutNofRuns
-				IntForGrid.set_TextMatrix(q, 3 + J, CStr(sngTotIntBrcF(J, q, ch)))
+				IntForGrid.set_TextMatrix(q, 3 + J, CStr(sngTotIntBrcF(J, q, intMember)))
 			Next J
 		Next q
 	End Sub
